@@ -1,0 +1,51 @@
+Partial Class frmMain
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents DockManager1 As DevExpress.XtraBars.Docking.DockManager
+    Friend WithEvents dpReports As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents DockPanel1_Container As DevExpress.XtraBars.Docking.ControlContainer
+    Friend WithEvents gcTreeview As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents tlReport As DevExpress.XtraTreeList.TreeList
+    Friend WithEvents gcSaveReportAs As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents dlfMain As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents rsbMain As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents rcMain As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents rpReportTools As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents rpgServerTools As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpChartOptions As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents rpPivotOptions As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents rpgSummaryShow As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents bbiCaramel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiMoneyTwins As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiLilian As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiTheAsphaltWorld As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiiMaginary As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiBlack As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiBlue As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiCoffee As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiLiquidSky As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiLondonLiquidSky As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiGlassOceans As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiSturdust As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiXmas2008Blue As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiValentine As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiMcSkin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiSummer2008 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiPumpkin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiDarkSide As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpSkins As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents rpgClassicSkins As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgExtraSkins As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpPrintOptions As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents rpgPrint As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgExport As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents SqlConnection1 As System.Data.SqlClient.SqlConnection
+    Friend WithEvents rpLanguage As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents rpgReportTools As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents xtcMain As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents xtpPivot As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents bbiNewReport As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiLoadReport As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiPrinPreview As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiExportToExcel As DevExpress.XtraBars.BarButtonItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents bbiExportToWord As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiExportToTextl As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiExportToPdf As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiExportToHtml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiExportToImage As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpgLanguageOptions As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents bbiTurkish As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiEnglish As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiRussian As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiFrench As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiItalian As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiGerman As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ic32 As DevExpress.Utils.ImageCollection
+    Friend WithEvents ic48 As DevExpress.Utils.ImageCollection
+    Friend WithEvents bbiSaveReportAs As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiAbout As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiSecureExit As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpgHelp As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents bbiRefresh As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiRemove As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiLock As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiXmlSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents TORROVELAnalysisDataSet As QSReportforMSSQL.TORROVELAnalysisDataSet
+    Friend WithEvents CNS_REPORTTableAdapter As QSReportforMSSQL.TORROVELAnalysisDataSetTableAdapters.CNS_REPORTTableAdapter
+    Friend WithEvents CNSREPORTBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents colIS_REPORT As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colSTR_REPORT As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colXML_LAYOUT As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colSTR_CONNECTION As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colID_DBSERVER_TYPE As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colSTR_SRVER_NAME As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colSTR_SERVER_IP As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colSTR_DATABASE As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colSTR_TABLE As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colSTR_TABLE_KIND As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colIS_STATIC As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colID_ORGINAL_USER As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colID_CREATE_USER As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colID_MODIFY_USER As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colID_LASTUSE_USER As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colDT_CREATE_DATETIME As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colDT_MODIFY_DATETIME As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colDT_LASTUSE_DATETIME As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colID_REPORT2 As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colID_PARENT2 As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents teSaveAsReportName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblSaveAsReportName As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents bbiXmlLoad As DevExpress.XtraBars.BarButtonItem
+End Class
