@@ -24,6 +24,7 @@ Partial Public Class frmMain
             ' Security check
             If Not CheckRegistration() Then
                 Dim frmReg As New frmRegister()
+                frmReg.sProductKey = sProgKey
                 ' OK continues loading; any other result closes the form.
                 If frmReg.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Else
@@ -54,7 +55,7 @@ Partial Public Class frmMain
             If sCurrentUserSkin <> Nothing Then dlfMain.LookAndFeel.SetSkinStyle(sCurrentUserSkin)
             'set UI culture according to language saved in settings
             Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo(sUserLanguage)
-            If sUserLanguage <> Nothing Then SetCultureUI(sUserLanguage)
+            If sUserLanguage <> Nothing Then SetCulture(sUserLanguage)
             tlReport.ExpandAll()
             Me.WindowState = FormWindowState.Maximized
         End Try
@@ -82,11 +83,46 @@ Partial Public Class frmMain
 
 #End Region
 
+#Region "Registration"
+    Private Function CheckRegistration() As Boolean
+        ' The product key belongs to this installation; a licence for it carries the check key
+        ' on its first line and the product key on its second.
+        sProgKey = GetKeyHash(Environment.MachineName & "|" & My.Application.Info.ProductName & "|" & My.Application.Info.Version.Major)
+        sCheckKey = GetKeyHash(StrReverse(sProgKey) & "|" & My.Application.Info.ProductName)
+        Return sRegisterKey = sCheckKey AndAlso sEmailKey = sProgKey AndAlso sRegisterKey <> ""
+    End Function
+
+    Private Function GetKeyHash(ByVal sText As String) As String
+        Dim bHash() As Byte = System.Security.Cryptography.SHA256.Create().ComputeHash(System.Text.Encoding.UTF8.GetBytes(sText))
+        Dim sHex As String = BitConverter.ToString(bHash, 0, 10).Replace("-", "")
+        Return sHex.Substring(0, 5) & "-" & sHex.Substring(5, 5) & "-" & sHex.Substring(10, 5) & "-" & sHex.Substring(15, 5)
+    End Function
+
+    Public Sub SendEmailMessage(ByVal sTo As String, ByVal sFrom As String, ByVal sSubject As String, ByVal sBody As String, ByVal sAttachment As String)
+        Dim mMessage As New System.Net.Mail.MailMessage(sFrom, sTo, sSubject, sBody)
+        If sAttachment <> "" Then mMessage.Attachments.Add(New System.Net.Mail.Attachment(sAttachment))
+        Dim sClient As New System.Net.Mail.SmtpClient(My.Settings.SmtpHost, My.Settings.SmtpPort)
+        Try
+            sClient.Send(mMessage)
+        Finally
+            mMessage.Dispose()
+        End Try
+    End Sub
+#End Region
+
     Private Sub bbiCaramel_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCaramel.ItemClick, bbiMoneyTwins.ItemClick, bbiLilian.ItemClick, bbiTheAsphaltWorld.ItemClick, bbiiMaginary.ItemClick, bbiBlack.ItemClick, bbiBlue.ItemClick, bbiCoffee.ItemClick, bbiLiquidSky.ItemClick, bbiLondonLiquidSky.ItemClick, bbiGlassOceans.ItemClick, bbiSturdust.ItemClick, bbiXmas2008Blue.ItemClick, bbiValentine.ItemClick, bbiMcSkin.ItemClick, bbiSummer2008.ItemClick, bbiPumpkin.ItemClick, bbiDarkSide.ItemClick
         ' The button's Tag holds the skin name. One handler serves every skin button, and the
         ' choice is saved at once.
         dlfMain.LookAndFeel.SetSkinStyle(e.Item.Tag)
         sCurrentUserSkin = e.Item.Tag
+        SaveUserSeetings()
+    End Sub
+
+    Private Sub bbiTurkish_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiTurkish.ItemClick, bbiEnglish.ItemClick, bbiRussian.ItemClick, bbiFrench.ItemClick, bbiItalian.ItemClick, bbiGerman.ItemClick, bbiGreek.ItemClick
+        ' The button's Tag holds the culture code, saved for the user like the skin.
+        sUserLanguage = e.Item.Tag
+        Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo(sUserLanguage)
+        SetCulture(sUserLanguage)
         SaveUserSeetings()
     End Sub
 

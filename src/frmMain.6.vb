@@ -541,5 +541,16 @@ Partial Public Class frmMain
         End Try
     End Sub
     '################################################################################################
+    Private Sub bbiAbout_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAbout.ItemClick
+        Dim frmAbout As New About
+        frmAbout.ShowDialog()
+    End Sub
+    '################################################################################################
+    Private Sub bbiRegister_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiRegister.ItemClick
+        Dim frmReg As New frmRegister()
+        frmReg.sProductKey = sProgKey
+        frmReg.ShowDialog()
+    End Sub
+    '################################################################################################
 #End Region      ' - Event handlers
 End Class

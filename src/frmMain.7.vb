@@ -160,6 +160,25 @@ Partial Public Class frmMain
         ' This works the same way for the compare grid, using its own point set.
         pgcReportCompare.Cells.MultiSelection.SetSelection(CreateSelectedPointsCompare())
     End Sub
+
+    Private Function CreateSelectedPoints() As Point()
+        Return GetDataCells(pgcReport)
+    End Function
+
+    Private Function CreateSelectedPointsCompare() As Point()
+        Return GetDataCells(pgcReportCompare)
+    End Function
+
+    Private Function GetDataCells(ByVal pgr As DevExpress.XtraPivotGrid.PivotGridControl) As Point()
+        ' Every data cell of the grid, as (column, row).
+        Dim lPoints As New List(Of Point)
+        For iRow As Integer = 0 To pgr.Cells.RowCount - 1
+            For iColumn As Integer = 0 To pgr.Cells.ColumnCount - 1
+                lPoints.Add(New Point(iColumn, iRow))
+            Next
+        Next
+        Return lPoints.ToArray()
+    End Function
     Private Sub bciHorizontal_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bciHorizontal.CheckedChanged
         ' On the split container, Horizontal = True puts the panels side by side. The flag is
         ' therefore set to the inverse of the item, and checking it stacks pivot and chart one

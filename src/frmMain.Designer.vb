@@ -818,6 +818,7 @@ Partial Class frmMain
         Me.bbiTurkish.ImageIndex = 17
         Me.bbiTurkish.LargeImageIndex = 17
         Me.bbiTurkish.Name = "bbiTurkish"
+        Me.bbiTurkish.Tag = "TR"
         '
         'bbiEnglish
         '
@@ -826,6 +827,7 @@ Partial Class frmMain
         Me.bbiEnglish.ImageIndex = 18
         Me.bbiEnglish.LargeImageIndex = 18
         Me.bbiEnglish.Name = "bbiEnglish"
+        Me.bbiEnglish.Tag = "EN"
         '
         'bbiRussian
         '
@@ -834,6 +836,7 @@ Partial Class frmMain
         Me.bbiRussian.ImageIndex = 13
         Me.bbiRussian.LargeImageIndex = 13
         Me.bbiRussian.Name = "bbiRussian"
+        Me.bbiRussian.Tag = "RU"
         '
         'bbiFrench
         '
@@ -842,6 +845,7 @@ Partial Class frmMain
         Me.bbiFrench.ImageIndex = 7
         Me.bbiFrench.LargeImageIndex = 7
         Me.bbiFrench.Name = "bbiFrench"
+        Me.bbiFrench.Tag = "FR"
         '
         'bbiItalian
         '
@@ -850,6 +854,7 @@ Partial Class frmMain
         Me.bbiItalian.ImageIndex = 10
         Me.bbiItalian.LargeImageIndex = 10
         Me.bbiItalian.Name = "bbiItalian"
+        Me.bbiItalian.Tag = "IT"
         '
         'bbiGerman
         '
@@ -858,6 +863,7 @@ Partial Class frmMain
         Me.bbiGerman.ImageIndex = 3
         Me.bbiGerman.LargeImageIndex = 3
         Me.bbiGerman.Name = "bbiGerman"
+        Me.bbiGerman.Tag = "DE"
         '
         'bbiSaveReportAs
         '
@@ -1259,6 +1265,7 @@ Partial Class frmMain
         Me.bbiGreek.ImageIndex = 4
         Me.bbiGreek.LargeImageIndex = 4
         Me.bbiGreek.Name = "bbiGreek"
+        Me.bbiGreek.Tag = "EL"
         '
         'ic48
         '

@@ -473,4 +473,19 @@ Module mdlTORROVELAnalysis
     Public sEmailKey As String
     Public sRegisterKey As String
 
+    Public Enum UserLoginStatus
+        NoError = 1
+        InvalidUserName = 0
+        WrongPassword = -1
+    End Enum
+
+#Region "Error Log"
+    Public Sub WriteToErrorLog(ByVal sMessage As String, ByVal sSource As String)
+        Try
+            System.IO.File.AppendAllText(System.IO.Path.Combine(Application.StartupPath, "ErrorLog.txt"), Now.ToString("yyyy-MM-dd HH:mm:ss") & " [" & sSource & "] " & sMessage & Environment.NewLine)
+        Catch ex As Exception
+        End Try
+    End Sub
+#End Region
+
 End Module

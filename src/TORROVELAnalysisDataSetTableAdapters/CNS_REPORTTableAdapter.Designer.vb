@@ -1,0 +1,132 @@
+Namespace TORROVELAnalysisDataSetTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve and save data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.DataObjectAttribute(true),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Class CNS_REPORTTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
+        
+        Private _connection As Global.System.Data.SqlClient.SqlConnection
+        
+        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        
+        Private _clearBeforeFill As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend ReadOnly Property Connection() As Global.System.Data.SqlClient.SqlConnection
+            Get
+                If (Me._connection Is Nothing) Then
+                    Me.InitConnection
+                End If
+                Return Me._connection
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
+            Get
+                If (Me._commandCollection Is Nothing) Then
+                    Me.InitCommandCollection
+                End If
+                Return Me._commandCollection
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitAdapter()
+            Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter
+            Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping
+            tableMapping.SourceTable = "Table"
+            tableMapping.DataSetTable = "CNS_REPORT"
+            tableMapping.ColumnMappings.Add("ID_REPORT", "ID_REPORT")
+            tableMapping.ColumnMappings.Add("ID_PARENT", "ID_PARENT")
+            tableMapping.ColumnMappings.Add("IS_REPORT", "IS_REPORT")
+            tableMapping.ColumnMappings.Add("STR_REPORT", "STR_REPORT")
+            tableMapping.ColumnMappings.Add("XML_LAYOUT", "XML_LAYOUT")
+            tableMapping.ColumnMappings.Add("STR_CONNECTION", "STR_CONNECTION")
+            tableMapping.ColumnMappings.Add("ID_DBSERVER_TYPE", "ID_DBSERVER_TYPE")
+            tableMapping.ColumnMappings.Add("STR_SRVER_NAME", "STR_SRVER_NAME")
+            tableMapping.ColumnMappings.Add("STR_SERVER_IP", "STR_SERVER_IP")
+            tableMapping.ColumnMappings.Add("STR_DATABASE", "STR_DATABASE")
+            tableMapping.ColumnMappings.Add("STR_TABLE", "STR_TABLE")
+            tableMapping.ColumnMappings.Add("STR_TABLE_KIND", "STR_TABLE_KIND")
+            tableMapping.ColumnMappings.Add("IS_STATIC", "IS_STATIC")
+            tableMapping.ColumnMappings.Add("ID_ORGINAL_USER", "ID_ORGINAL_USER")
+            tableMapping.ColumnMappings.Add("ID_CREATE_USER", "ID_CREATE_USER")
+            tableMapping.ColumnMappings.Add("ID_MODIFY_USER", "ID_MODIFY_USER")
+            tableMapping.ColumnMappings.Add("ID_LASTUSE_USER", "ID_LASTUSE_USER")
+            tableMapping.ColumnMappings.Add("DT_CREATE_DATETIME", "DT_CREATE_DATETIME")
+            tableMapping.ColumnMappings.Add("DT_MODIFY_DATETIME", "DT_MODIFY_DATETIME")
+            tableMapping.ColumnMappings.Add("DT_LASTUSE_DATETIME", "DT_LASTUSE_DATETIME")
+            tableMapping.ColumnMappings.Add("ID_REPORT2", "ID_REPORT2")
+            tableMapping.ColumnMappings.Add("ID_PARENT2", "ID_PARENT2")
+            tableMapping.ColumnMappings.Add("XML_LAYOUT2", "XML_LAYOUT2")
+            Me._adapter.TableMappings.Add(tableMapping)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitConnection()
+            Me._connection = New Global.System.Data.SqlClient.SqlConnection
+            Me._connection.ConnectionString = My.MySettings.Default.QSReportsforSQLConnectionString
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitCommandCollection()
+            Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
+            Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand
+            Me._commandCollection(0).Connection = Me.Connection
+            Me._commandCollection(0).CommandText = "SELECT ID_REPORT, ID_PARENT, IS_REPORT, STR_REPORT, XML_LAYOUT, STR_CONNECTION, "& _ 
+                "ID_DBSERVER_TYPE, STR_SRVER_NAME, STR_SERVER_IP, STR_DATABASE, STR_TABLE, STR_TA"& _ 
+                "BLE_KIND, IS_STATIC, ID_ORGINAL_USER, ID_CREATE_USER, ID_MODIFY_USER, ID_LASTUSE"& _ 
+                "_USER, DT_CREATE_DATETIME, DT_MODIFY_DATETIME, DT_LASTUSE_DATETIME, ID_REPORT AS"& _ 
+                " ID_REPORT2, ID_PARENT AS ID_PARENT2, CAST(XML_LAYOUT AS varchar(8000)) AS XML_L"& _ 
+                "AYOUT2 FROM dbo.CNS_REPORT"
+            Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As TORROVELAnalysisDataSet.CNS_REPORTDataTable) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+    End Class
+End Namespace
