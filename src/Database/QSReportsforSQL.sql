@@ -1,0 +1,75 @@
+-- The program's own database (QSReportsforSQL) for Microsoft SQL Server: the tables that the
+-- program reads and writes, with the columns of its typed DataSet, and their first rows.
+-- Plain T-SQL that the SQL Server stand-in (stubs/SqlServer, on SQLite) also runs.
+
+CREATE TABLE CNS_COUNTER (
+    STR_TABLE varchar(50) NOT NULL PRIMARY KEY,
+    INT_COUNTER int NULL
+);
+
+CREATE TABLE CNS_USER (
+    ID_USER int NOT NULL PRIMARY KEY,
+    STR_USER varchar(50) NULL,
+    STR_PASSWORD nvarchar(50) NULL,
+    ID_USERGROUP int NULL,
+    IS_ONLINE int NULL,
+    STR_SKIN varchar(50) NULL,
+    STR_LANGUAGE varchar(50) NULL
+);
+
+CREATE TABLE CNS_REPORT (
+    ID_REPORT int NOT NULL PRIMARY KEY,
+    ID_PARENT int NULL,
+    IS_REPORT int NULL,
+    STR_REPORT varchar(250) NULL,
+    XML_LAYOUT varbinary(max) NULL,
+    STR_CONNECTION varchar(1000) NULL,
+    ID_DBSERVER_TYPE int NULL,
+    STR_SRVER_NAME varchar(50) NULL,
+    STR_SERVER_IP varchar(50) NULL,
+    STR_DATABASE varchar(50) NULL,
+    STR_TABLE varchar(50) NULL,
+    STR_TABLE_KIND varchar(50) NULL,
+    IS_STATIC int NULL,
+    ID_ORGINAL_USER int NULL,
+    ID_CREATE_USER int NULL,
+    ID_MODIFY_USER int NULL,
+    ID_LASTUSE_USER int NULL,
+    DT_CREATE_DATETIME datetime NULL,
+    DT_MODIFY_DATETIME datetime NULL,
+    DT_LASTUSE_DATETIME datetime NULL
+);
+
+CREATE TABLE CNS_REPORT_FIELDS (
+    ID_REPORT_FIELDS int NOT NULL PRIMARY KEY,
+    ID_FIELD_KIND int NULL,
+    ID_REPORT int NULL,
+    STR_FIELDNAME varchar(50) NULL,
+    STR_ALIAS varchar(50) NULL,
+    IS_VISIBLE int NULL
+);
+
+CREATE TABLE CNS_FIELD_KIND (
+    ID_FIELD_KIND int NOT NULL PRIMARY KEY,
+    STR_FIELD_KIND varchar(50) NULL
+);
+
+-- The new-report wizard's field list; SELECTED holds 'True' or 'False'.
+CREATE TABLE TMP_FIELD (
+    FIELDNAME varchar(50) NOT NULL PRIMARY KEY,
+    ALIAS varchar(50) NULL,
+    FIELDKIND int NULL,
+    SELECTED varchar(50) NULL,
+    ID_USER int NULL
+);
+
+INSERT INTO CNS_COUNTER (STR_TABLE, INT_COUNTER) VALUES ('CNS_REPORT', 0);
+INSERT INTO CNS_COUNTER (STR_TABLE, INT_COUNTER) VALUES ('CNS_REPORT_FIELDS', 0);
+
+INSERT INTO CNS_FIELD_KIND (ID_FIELD_KIND, STR_FIELD_KIND) VALUES (1, 'Data');
+INSERT INTO CNS_FIELD_KIND (ID_FIELD_KIND, STR_FIELD_KIND) VALUES (2, 'Filter');
+INSERT INTO CNS_FIELD_KIND (ID_FIELD_KIND, STR_FIELD_KIND) VALUES (3, 'Row');
+INSERT INTO CNS_FIELD_KIND (ID_FIELD_KIND, STR_FIELD_KIND) VALUES (4, 'Column');
+
+INSERT INTO CNS_USER (ID_USER, STR_USER, STR_PASSWORD, ID_USERGROUP, IS_ONLINE, STR_SKIN, STR_LANGUAGE)
+VALUES (1, 'sys', 'sys', 1, 0, '', 'EN');
