@@ -383,16 +383,18 @@ Namespace DevExpress.XtraCharts
             For Each v As Double In hi
                 If Not Double.IsNaN(v) Then vmin = Math.Min(vmin, v) : vmax = Math.Max(vmax, v)
             Next
+            vmin = Math.Round(vmin, 9) : vmax = Math.Round(vmax, 9)
             If vmax = vmin Then vmax = vmin + 1
             Dim stp As Double = Nice((vmax - vmin) / 5)
             vmin = Math.Floor(vmin / stp) * stp : vmax = Math.Ceiling(vmax / stp) * stp
             ' Depth: one slice per series (one for stacked kinds), shifted up and right.
-            Dim slices As Integer = If(d3 Is Nothing, 0, If(bStack, 1, nS))
+            Dim slices As Integer = If(d3 Is Nothing, 0, If(bStack OrElse t = ViewType.Bar3D, 1, nS))
             Dim ang As Double = If(d3 Is Nothing, 0, d3.Angle * Math.PI / 180)
             Dim depth As Double = If(d3 Is Nothing, 0, Math.Min(28, plot.Width / Math.Max(1, nA) / 2) * d3.DepthScale)
             Dim dx As Single = CSng(Math.Cos(ang) * depth), dy As Single = CSng(-Math.Sin(ang) * depth)
             Dim yLabelW As Integer = CInt(Math.Max(g.MeasureString(Num(vmin) & If(bFull, "%", ""), Font).Width, g.MeasureString(Num(vmax) & If(bFull, "%", ""), Font).Width)) + 6
-            Dim front As New RectangleF(plot.X + yLabelW, plot.Y - dy * slices, plot.Width - yLabelW - dx * slices, plot.Height - Font.Height - 8 + dy * slices)
+            Dim top0 As Integer = If(SeriesTemplate.Label.Visible, Font.Height + 2, Font.Height \ 2)
+            Dim front As New RectangleF(plot.X + yLabelW, plot.Y + top0 - dy * slices, plot.Width - yLabelW - dx * slices, plot.Height - top0 - Font.Height - 8 + dy * slices)
             If front.Width < 10 OrElse front.Height < 10 Then Return
             Dim Y = Function(v As Double) CSng(front.Bottom - (v - vmin) / (vmax - vmin) * front.Height)
             Dim catW As Single = front.Width / nA
@@ -416,7 +418,8 @@ Namespace DevExpress.XtraCharts
                     g.DrawString(cd.Args(a), Font, Brushes.DimGray, New RectangleF(Xc(a) - catW * every / 2, front.Bottom + 4, catW * every, Font.Height + 2), New StringFormat With {.Alignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap})
                 Next
             End Using
-            ' Back slices first.
+            ' Back slices first; point labels over everything.
+            Dim labels As New List(Of Tuple(Of String, PointF))
             For s As Integer = nS - 1 To 0 Step -1
                 Dim z As Integer = If(slices > 1, s, 0)
                 Dim ox As Single = dx * z, oy As Single = dy * z
@@ -435,7 +438,7 @@ Namespace DevExpress.XtraCharts
                                 g.FillPolygon(top, {New PointF(r.Left, r.Top), New PointF(r.Left + ddx, r.Top + ddy), New PointF(r.Right + ddx, r.Top + ddy), New PointF(r.Right, r.Top)})
                             End If
                             g.FillRectangle(br, r)
-                            If SeriesTemplate.Label.Visible Then g.DrawString(Num(cd.V(s, a)), Font, Brushes.Black, New RectangleF(r.X - 20, r.Y - Font.Height - 1, r.Width + 40, Font.Height), New StringFormat With {.Alignment = StringAlignment.Center})
+                            If SeriesTemplate.Label.Visible Then labels.Add(Tuple.Create(Num(cd.V(s, a)), New PointF(r.X + r.Width / 2 - g.MeasureString(Num(cd.V(s, a)), Font).Width / 2, r.Y - Font.Height - 1)))
                         Next
                     Else
                         ' Lines and areas: the points of this series (gaps where it has none).
@@ -456,9 +459,16 @@ Namespace DevExpress.XtraCharts
                         Next
                         For i As Integer = 0 To runs.Count - 1
                             Dim pts As PointF() = runs(i).ToArray()
+                            If bSpline AndAlso pts.Length > 2 Then
+                                Using sp As New GraphicsPath()
+                                    sp.AddCurve(pts)
+                                    sp.Flatten()
+                                    pts = sp.PathPoints
+                                End Using
+                            End If
                             If bArea Then
                                 Using path As New GraphicsPath()
-                                    If bSpline AndAlso pts.Length > 2 Then path.AddCurve(pts) Else path.AddLines(pts)
+                                    path.AddLines(pts)
                                     Dim bp As List(Of PointF) = bases(i).ToList()
                                     bp.Reverse()
                                     path.AddLines(bp.ToArray())
@@ -475,10 +485,10 @@ Namespace DevExpress.XtraCharts
                                 Next
                             End If
                             If Not bPoint AndAlso pts.Length > 1 Then
-                                If bSpline AndAlso pts.Length > 2 Then g.DrawCurve(pen, pts) Else g.DrawLines(pen, pts)
+                                g.DrawLines(pen, pts)
                             End If
                             If bPoint OrElse (Not bArea AndAlso d3 Is Nothing) Then
-                                For Each p As PointF In pts
+                                For Each p As PointF In runs(i)
                                     g.FillEllipse(br, p.X - 4, p.Y - 4, 8, 8)
                                 Next
                             End If
@@ -486,11 +496,14 @@ Namespace DevExpress.XtraCharts
                         If SeriesTemplate.Label.Visible Then
                             For a As Integer = 0 To nA - 1
                                 If Double.IsNaN(hi(s, a)) Then Continue For
-                                g.DrawString(Num(cd.V(s, a)), Font, Brushes.Black, New PointF(Xc(a) + ox + 3, Y(hi(s, a)) + oy - Font.Height - 2))
+                                labels.Add(Tuple.Create(Num(cd.V(s, a)), New PointF(Xc(a) + ox + 3, Y(hi(s, a)) + oy - Font.Height - 2)))
                             Next
                         End If
                     End If
                 End Using
+            Next
+            For Each lb In labels
+                g.DrawString(lb.Item1, Font, Brushes.Black, lb.Item2)
             Next
         End Sub
 

@@ -149,12 +149,14 @@ Namespace DevExpress.XtraPivotGrid
             mList.Add(f)
         End Sub
 
-        ' Numbers the fields of f's area 0, 1, 2 ... keeping their order, f going before a field
+        ' Numbers the fields of each area 0, 1, 2 ... keeping their order, f going before a field
         ' that had the same index.
         Friend Sub Renumber(ByVal f As PivotGridField)
-            Dim same = mList.Where(Function(x) x.Area = f.Area).OrderBy(Function(x) x.AreaIndex).ThenBy(Function(x) If(x Is f, 0, 1)).ToList()
-            For i As Integer = 0 To same.Count - 1
-                same(i).SetAreaIndex(i)
+            For Each grp In mList.GroupBy(Function(x) x.Area)
+                Dim same = grp.OrderBy(Function(x) x.AreaIndex).ThenBy(Function(x) If(x Is f, 0, 1)).ToList()
+                For i As Integer = 0 To same.Count - 1
+                    same(i).SetAreaIndex(i)
+                Next
             Next
         End Sub
 
