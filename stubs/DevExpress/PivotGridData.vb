@@ -88,6 +88,7 @@ Namespace DevExpress.XtraPivotGrid.Data
                     Next
                 Next
             End If
+            If oTable Is Nothing Then Return
             Rows = Flatten(rowRoot, RowFields.Count, oView.ShowRowTotals, oView.ShowRowGrandTotals, oView)
             Dim cols = Flatten(colRoot, ColumnFields.Count, oView.ShowColumnTotals, oView.ShowColumnGrandTotals, oView)
             Columns = New List(Of PivotAxisItem)

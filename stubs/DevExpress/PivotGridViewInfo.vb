@@ -75,10 +75,13 @@ Namespace DevExpress.XtraPivotGrid.ViewInfo
                 ' Widths of the data columns.
                 Dim cw(d.Columns.Count - 1) As Integer
                 For c As Integer = 0 To d.Columns.Count - 1
-                    cw(c) = 60
+                    ' The longest text of the column is measured (digits are about equally wide).
+                    Dim sLong As String = ""
                     For r As Integer = 0 To d.Rows.Count - 1
-                        cw(c) = Math.Max(cw(c), M(d.GetCellText(r, c), mFont) + 12)
+                        Dim sCell As String = d.GetCellText(r, c)
+                        If sCell.Length > sLong.Length Then sLong = sCell
                     Next
+                    cw(c) = Math.Max(60, M(sLong & "0", mFont) + 12)
                 Next
                 Fit(cw, colSpans.Select(Function(sp) Tuple.Create(sp.Start, sp.Count, M(sp.Text, If(sp.ValueType = PivotGridValueType.Value, mFont, mBold)) + 12)))
                 colX = Cumulate(cw, RW)
