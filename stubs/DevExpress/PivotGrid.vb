@@ -609,7 +609,7 @@ Namespace DevExpress.XtraPivotGrid
                 Dim f As PivotGridField = mDragField
                 mDragField = Nothing
                 Cursor = Cursors.Default
-                If Math.Abs(e.X - mDragStart.X) + Math.Abs(e.Y - mDragStart.Y) > 4 Then
+                If Math.Abs(e.X - mDragStart.X) + Math.Abs(e.Y - mDragStart.Y) > 4 AndAlso ClientRectangle.Contains(e.Location) Then
                     Dim hi As PivotGridHitInfo = ViewInfo().CalcHitInfo(ContentPoint(e.Location))
                     If hi.DropArea.HasValue Then
                         ' The drop place counts f's own header when f sits left of (above) it in the same area.

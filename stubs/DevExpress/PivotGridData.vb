@@ -189,13 +189,15 @@ Namespace DevExpress.XtraPivotGrid.Data
             For i As Integer = 0 To item.Values.Length - 1
                 parts.Add(GetValueText(bRow, item, i))
             Next
-            If item.ValueType = PivotGridValueType.GrandTotal Then parts.Add(GrandTotalText)
-            If Not bRow AndAlso DataFields.Count > 1 AndAlso item.DataIndex >= 0 Then parts.Add(DataFields(item.DataIndex).HeaderText)
+            ' A column with no column fields is named after its data field alone.
+            Dim bDataOnly As Boolean = Not bRow AndAlso ColumnFields.Count = 0 AndAlso item.DataIndex >= 0
+            If item.ValueType = PivotGridValueType.GrandTotal AndAlso Not bDataOnly Then parts.Add(GrandTotalText)
+            If Not bRow AndAlso item.DataIndex >= 0 AndAlso (DataFields.Count > 1 OrElse bDataOnly) Then parts.Add(DataFields(item.DataIndex).HeaderText)
             Return String.Join(" | ", parts)
         End Function
 
         ' The heading cells of one axis: for each item and level the text and how far it spans.
-        ' Cells of neighbouring items that belong to one group share an id and are merged.
+        ' Cells of neighbouring items that belong to one group (or total) share an id and are merged.
         Friend Function GetHeaderSpans(ByVal bRow As Boolean) As List(Of HeaderSpan)
             Dim items = If(bRow, Rows, Columns)
             Dim f As Integer = If(bRow, RowFields, ColumnFields).Count
@@ -215,12 +217,12 @@ Namespace DevExpress.XtraPivotGrid.Data
                         If L > 0 Then Continue For
                         sp.Text = If(Not bRow AndAlso f = 0 AndAlso DataFields.Count = 1, DataFields(0).HeaderText, GrandTotalText)
                         sp.Levels = Math.Max(1, f)
-                        ids(i, L) = "#" & i
+                        ids(i, L) = "G"
                     ElseIf it.ValueType = PivotGridValueType.Total AndAlso L >= d - 1 Then
                         If L > d - 1 Then Continue For
                         sp.Text = GetValueText(bRow, it, L)
                         sp.Levels = f - L
-                        ids(i, L) = "#" & i
+                        ids(i, L) = "T" & it.Key
                     Else
                         sp.Text = GetValueText(bRow, it, L)
                         ids(i, L) = String.Concat(it.Values.Take(L + 1).Select(Function(v) KeyPart(v)))
@@ -239,7 +241,7 @@ Namespace DevExpress.XtraPivotGrid.Data
                     End If
                     Dim sp As HeaderSpan = cells(i, L)
                     Dim j As Integer = i + 1
-                    While j < items.Count AndAlso cells(j, L) IsNot Nothing AndAlso Not ids(i, L).StartsWith("#") AndAlso ids(j, L) = ids(i, L)
+                    While j < items.Count AndAlso cells(j, L) IsNot Nothing AndAlso ids(j, L) = ids(i, L)
                         j += 1
                     End While
                     sp.Count = j - i

@@ -216,7 +216,7 @@ Namespace DevExpress.XtraPivotGrid.ViewInfo
             ElseIf p.Y < yData Then
                 a = PivotArea.ColumnArea
             Else
-                a = PivotArea.DataArea
+                Return hi
             End If
             hi.DropArea = a
             If a = PivotArea.RowArea AndAlso p.Y >= yHead Then
