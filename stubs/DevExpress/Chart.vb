@@ -55,7 +55,14 @@ Namespace DevExpress.XtraCharts
 
     ' How a series is drawn.
     Public Class SeriesViewBase
+        Implements ISupportInitialize
         Friend ReadOnly Type As ViewType
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Friend Sub New(ByVal t As ViewType)
             Type = t
@@ -70,7 +77,14 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public Class SeriesLabelBase
+        Implements ISupportInitialize
         Friend Changed As Action
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private mVisible As Boolean = True
         Public Property LineVisible As Boolean
         Public Property OverlappingOptionsTypeName As String = ""
