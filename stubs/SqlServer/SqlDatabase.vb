@@ -234,6 +234,9 @@ Public Class SqlDatabase
                     Catch
                         sDecl(i) = ""
                     End Try
+                    ' A CAST(... AS type) AS name column has the type it is cast to.
+                    Dim mCast As Match = Regex.Match(sStatement, "CAST\s*\(.+?\s+AS\s+(\w+)[^)]*\)\)?\s+AS\s+\[?" & Regex.Escape(rd.GetName(i)) & "\b", RegexOptions.IgnoreCase)
+                    If mCast.Success Then sDecl(i) = mCast.Groups(1).Value
                 Next
                 While rd.Read()
                     Dim row(rd.FieldCount - 1) As Object
@@ -294,7 +297,7 @@ Public Class SqlDatabase
             ElseIf TypeOf oFirst Is Byte() Then
                 c.Kind = "varbinary"
             Else
-                c.Kind = If(d = "TEXT", "nvarchar", If(d = "REAL", "float", If(d = "INTEGER", "int", "varbinary")))
+                c.Kind = If(d = "TEXT" OrElse d = "", "nvarchar", If(d = "REAL", "float", If(d = "INTEGER", "int", "varbinary")))
             End If
         ElseIf d.Contains("BIGINT") Then
             c.Kind = "bigint"
