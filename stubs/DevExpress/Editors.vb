@@ -36,6 +36,17 @@ Namespace DevExpress.XtraEditors
             If c.IsEmpty Then ResetBackColor() Else BackColor = c
         End Sub
 
+        ' Mono may leave a dialog without a control box shorter than its scaled content; the
+        ' client area is grown so that every undocked control is inside it.
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            Dim need As Integer = 0
+            For Each c As Control In Controls
+                If c.Dock = DockStyle.None Then need = Math.Max(need, c.Bottom + 6)
+            Next
+            If need > ClientSize.Height AndAlso WindowState = FormWindowState.Normal Then ClientSize = New Size(ClientSize.Width, need)
+            MyBase.OnLoad(e)
+        End Sub
+
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
             RemoveHandler DevExpress.LookAndFeel.UserLookAndFeel.Default.StyleChanged, AddressOf SkinChanged
             MyBase.Dispose(disposing)

@@ -184,7 +184,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Private ReadOnly mKind As LinkViewKind
         Private ReadOnly mRibbon As RibbonControl
         Private ReadOnly mRelayout As Action
-        Private mHot As Boolean, mDown As Boolean, mUpdating As Boolean
+        Private mHot As Boolean, mDown As Boolean, mUpdating As Boolean, mInShowing As Boolean
         Private mEditor As Control
         Private mEditorItem As RepositoryItem
         Private ReadOnly mTip As New ToolTip
@@ -251,8 +251,11 @@ Namespace DevExpress.XtraBars.Ribbon
                 mEditor = cb
             ElseIf TypeOf bei.Edit Is RepositoryItemComboBox Then
                 Dim cmb As New ComboBox With {.IntegralHeight = False, .MaxDropDownItems = 16}
+                ' ShowingEditor is raised when the box is entered and again when its list opens;
+                ' the list is refilled only when a handler changed the items.
+                AddHandler cmb.Enter, Sub(s, e) RaiseShowingEditor()
                 AddHandler cmb.DropDown, Sub(s, e)
-                                             If Not bei.OnShowingEditor(Link) Then cmb.DroppedDown = False
+                                             If Not RaiseShowingEditor() Then cmb.DroppedDown = False
                                          End Sub
                 AddHandler cmb.SelectedIndexChanged, Sub(s, e)
                                                          If mUpdating OrElse cmb.SelectedIndex < 0 Then Return
@@ -275,8 +278,20 @@ Namespace DevExpress.XtraBars.Ribbon
         End Sub
 
         Private Sub EditorPropertiesChanged(ByVal sender As Object, ByVal e As EventArgs)
-            FillEditor()
+            If Not mInShowing Then FillEditor()
         End Sub
+
+        Private Function RaiseShowingEditor() As Boolean
+            Dim ok As Boolean
+            mInShowing = True
+            Try
+                ok = CType(Link.Item, BarEditItem).OnShowingEditor(Link)
+            Finally
+                mInShowing = False
+            End Try
+            FillEditor()
+            Return ok
+        End Function
 
         ' Puts the repository item's settings and the item's EditValue into the editor.
         Private Sub FillEditor()
