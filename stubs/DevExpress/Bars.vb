@@ -56,7 +56,7 @@ Namespace DevExpress.XtraBars
         Inherits Component
         Public Event ItemClick As ItemClickEventHandler
         Friend Event Changed As EventHandler
-        Private mCaption As String = "", mHint As String = ""
+        Private mCaption As String = ""
         Private mVisibility As BarItemVisibility = BarItemVisibility.Always
         Private mEnabled As Boolean = True
         Private mImageIndex As Integer = -1, mLargeImageIndex As Integer = -1
@@ -75,16 +75,6 @@ Namespace DevExpress.XtraBars
             End Get
             Set(ByVal value As String)
                 mCaption = If(value, "")
-                NotifyChanged()
-            End Set
-        End Property
-
-        Public Property Hint As String
-            Get
-                Return mHint
-            End Get
-            Set(ByVal value As String)
-                mHint = If(value, "")
                 NotifyChanged()
             End Set
         End Property
@@ -277,12 +267,6 @@ Namespace DevExpress.XtraBars
             Me.Item = item
             Me.BeginGroup = beginGroup
         End Sub
-
-        Public ReadOnly Property Caption As String
-            Get
-                Return Item.Caption
-            End Get
-        End Property
     End Class
 
     Public Class BarItemLinkCollection

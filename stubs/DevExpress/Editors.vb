@@ -54,10 +54,8 @@ Namespace DevExpress.XtraEditors
     End Class
 
     ' A text editor: a Windows Forms box inside; EditValue is the value, Text what it shows.
-    <DefaultEvent("EditValueChanged")>
     Public Class TextEdit
         Inherits Control
-        Public Event EditValueChanged As EventHandler
         Protected ReadOnly mProps As RepositoryItem
         Protected ReadOnly mInner As Control
         Private mEditValue As Object
@@ -106,7 +104,6 @@ Namespace DevExpress.XtraEditors
                 Finally
                     mSetting = False
                 End Try
-                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -130,10 +127,7 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Private Sub InnerTextChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If Not mSetting Then
-                mEditValue = mInner.Text
-                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-            End If
+            If Not mSetting Then mEditValue = mInner.Text
             OnTextChanged(EventArgs.Empty)
         End Sub
 
@@ -163,7 +157,6 @@ Namespace DevExpress.XtraEditors
                 BackColor = mProps.Appearance.BackColor
                 If mProps.Appearance.BackColor.A = 255 OrElse Not TypeOf mInner Is TextBoxBase AndAlso Not TypeOf mInner Is ComboBox Then mInner.BackColor = mProps.Appearance.BackColor
             End If
-            If mProps.Appearance.Options.UseForeColor AndAlso Not mProps.Appearance.ForeColor.IsEmpty Then mInner.ForeColor = mProps.Appearance.ForeColor
             If mProps.Appearance.Options.UseFont AndAlso mProps.Appearance.Font IsNot Nothing Then mInner.Font = mProps.Appearance.Font
         End Sub
     End Class
@@ -200,8 +193,8 @@ Namespace DevExpress.XtraEditors
             Dim tb As TextBox = TryCast(mInner, TextBox)
             If tb IsNot Nothing Then tb.ReadOnly = mProps.ReadOnly OrElse Properties.TextEditStyle <> TextEditStyles.Standard
             For Each eb As EditorButton In Properties.Buttons
-                If Not eb.Visible OrElse HasOwnButton(eb) Then Continue For
-                Dim bc As New Button With {.Text = eb.DisplayText, .Dock = DockStyle.Right, .Width = 22, .Tag = eb, .Enabled = eb.Enabled, .TabStop = False, .FlatStyle = FlatStyle.System}
+                If HasOwnButton(eb) Then Continue For
+                Dim bc As New Button With {.Text = eb.DisplayText, .Dock = DockStyle.Right, .Width = 22, .Tag = eb, .TabStop = False, .FlatStyle = FlatStyle.System}
                 AddHandler bc.Click, Sub(s, e) OnButtonClick(CType(CType(s, Button).Tag, EditorButton))
                 mButtonControls.Add(bc)
                 Controls.Add(bc)
@@ -257,15 +250,6 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(ByVal value As Integer)
                 CType(mInner, ComboBox).SelectedIndex = value
-            End Set
-        End Property
-
-        Public Property SelectedItem As Object
-            Get
-                Return CType(mInner, ComboBox).SelectedItem
-            End Get
-            Set(ByVal value As Object)
-                CType(mInner, ComboBox).SelectedItem = value
             End Set
         End Property
 

@@ -55,10 +55,6 @@ Namespace DevExpress.XtraEditors.Controls
     ' One button of a button editor; New EditorButton() is an ellipsis ("...") button.
     Public Class EditorButton
         Public Property Kind As ButtonPredefines = ButtonPredefines.Ellipsis
-        Public Property Caption As String = ""
-        Public Property Visible As Boolean = True
-        Public Property Enabled As Boolean = True
-        Public Property Tag As Object
 
         Public Sub New()
         End Sub
@@ -68,9 +64,8 @@ Namespace DevExpress.XtraEditors.Controls
         End Sub
 
         ' The text drawn on the button.
-        Public ReadOnly Property DisplayText As String
+        Friend ReadOnly Property DisplayText As String
             Get
-                If Caption <> "" Then Return Caption
                 Select Case Kind
                     Case ButtonPredefines.Ellipsis : Return "..."
                     Case ButtonPredefines.Combo, ButtonPredefines.DropDown, ButtonPredefines.Down : Return "▼"
@@ -89,7 +84,7 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Class EditorButtonCollection
         Inherits ObjectModel.Collection(Of EditorButton)
-        Public Event CollectionChanged As EventHandler
+        Friend Event CollectionChanged As EventHandler
 
         Public Sub AddRange(ByVal buttons As EditorButton())
             For Each b As EditorButton In buttons
@@ -128,7 +123,7 @@ Namespace DevExpress.XtraEditors.Controls
     ' The items of a combo box editor; CollectionChanged lets open editors refill their lists.
     Public Class ComboBoxItemCollection
         Inherits ObjectModel.Collection(Of Object)
-        Public Event CollectionChanged As EventHandler
+        Friend Event CollectionChanged As EventHandler
 
         Public Sub AddRange(ByVal items As Object())
             For Each o As Object In items
@@ -156,14 +151,14 @@ Namespace DevExpress.XtraEditors.Controls
 
     ' A column of a look-up editor's drop-down list.
     Public Class LookUpColumnInfo
-        Public Property FieldName As String = ""
-        Public Property Caption As String = ""
-        Public Property Width As Integer = 20
-        Public Property FormatType As DevExpress.Utils.FormatType
-        Public Property FormatString As String = ""
-        Public Property Visible As Boolean = True
-        Public Property Alignment As DevExpress.Utils.HorzAlignment
-        Public Property SortOrder As DevExpress.Data.ColumnSortOrder
+        Friend Property FieldName As String = ""
+        Friend Property Caption As String = ""
+        Friend Property Width As Integer = 20
+        Friend Property FormatType As DevExpress.Utils.FormatType
+        Friend Property FormatString As String = ""
+        Friend Property Visible As Boolean = True
+        Friend Property Alignment As DevExpress.Utils.HorzAlignment
+        Friend Property SortOrder As DevExpress.Data.ColumnSortOrder
 
         Public Sub New()
         End Sub
@@ -195,8 +190,8 @@ Namespace DevExpress.XtraEditors.Controls
 
     ' One choice of a radio group editor.
     Public Class RadioGroupItem
-        Public Property Value As Object
-        Public Property Description As String = ""
+        Friend Property Value As Object
+        Friend Property Description As String = ""
 
         Public Sub New()
         End Sub

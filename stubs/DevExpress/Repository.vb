@@ -11,10 +11,9 @@ Namespace DevExpress.XtraEditors.Repository
         Implements ISupportInitialize
 
         ' Raised when a setting that changes what an editor shows is changed.
-        Public Event PropertiesChanged As EventHandler
+        Friend Event PropertiesChanged As EventHandler
 
         Public Property Name As String = ""
-        Public Property Tag As Object
         Public Property AccessibleName As String
         Public Property AccessibleDescription As String
         Public Property AutoHeight As Boolean = True
@@ -52,7 +51,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         ' The text an editor with these settings shows for a value.
-        Public Overridable Function GetDisplayText(ByVal value As Object) As String
+        Friend Overridable Function GetDisplayText(ByVal value As Object) As String
             If value Is Nothing OrElse TypeOf value Is DBNull Then Return mNullText
             Return Convert.ToString(value)
         End Function
@@ -146,7 +145,7 @@ Namespace DevExpress.XtraEditors.Repository
             RaiseEvent CheckStateChanged(sender, EventArgs.Empty)
         End Sub
 
-        Public Function IsChecked(ByVal value As Object) As Boolean
+        Friend Function IsChecked(ByVal value As Object) As Boolean
             If value Is Nothing OrElse TypeOf value Is DBNull Then Return False
             If Object.Equals(value, ValueChecked) OrElse String.Equals(Convert.ToString(value), Convert.ToString(ValueChecked), StringComparison.OrdinalIgnoreCase) Then Return True
             If Object.Equals(value, ValueUnchecked) OrElse String.Equals(Convert.ToString(value), Convert.ToString(ValueUnchecked), StringComparison.OrdinalIgnoreCase) Then Return False
@@ -156,11 +155,11 @@ Namespace DevExpress.XtraEditors.Repository
         End Function
 
         ' The value stored for a check state, converted to the type of ValueChecked/ValueUnchecked.
-        Public Function ValueOf(ByVal isChecked As Boolean) As Object
+        Friend Function ValueOf(ByVal isChecked As Boolean) As Object
             Return If(isChecked, ValueChecked, ValueUnchecked)
         End Function
 
-        Public Overrides Function GetDisplayText(ByVal value As Object) As String
+        Friend Overrides Function GetDisplayText(ByVal value As Object) As String
             Return If(IsChecked(value), "☑", "☐")
         End Function
     End Class
@@ -202,7 +201,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
 
         ' (value, display text) of each row of the data source.
-        Public Function GetListItems() As List(Of KeyValuePair(Of Object, String))
+        Friend Function GetListItems() As List(Of KeyValuePair(Of Object, String))
             Dim r As New List(Of KeyValuePair(Of Object, String))
             Dim list As IList = Nothing
             If TypeOf mDataSource Is IListSource Then
@@ -222,7 +221,7 @@ Namespace DevExpress.XtraEditors.Repository
             Return r
         End Function
 
-        Public Overrides Function GetDisplayText(ByVal value As Object) As String
+        Friend Overrides Function GetDisplayText(ByVal value As Object) As String
             If value Is Nothing OrElse TypeOf value Is DBNull Then Return NullText
             For Each kv As KeyValuePair(Of Object, String) In GetListItems()
                 If Object.Equals(kv.Key, value) OrElse Convert.ToString(kv.Key) = Convert.ToString(value) Then Return kv.Value

@@ -18,7 +18,7 @@ Namespace DevExpress.XtraBars.Ribbon
     Public Class RibbonPageGroup
         Inherits Component
         Friend Event Changed As EventHandler
-        Private mText As String = "", mVisible As Boolean = True
+        Private mText As String = ""
         Public Property Name As String = ""
         Public Property KeyTip As String = ""
         Public ReadOnly Property ItemLinks As New BarItemLinkCollection
@@ -33,16 +33,6 @@ Namespace DevExpress.XtraBars.Ribbon
             End Get
             Set(ByVal value As String)
                 mText = If(value, "")
-                RaiseEvent Changed(Me, EventArgs.Empty)
-            End Set
-        End Property
-
-        Public Property Visible As Boolean
-            Get
-                Return mVisible
-            End Get
-            Set(ByVal value As Boolean)
-                mVisible = value
                 RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
@@ -187,7 +177,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Private mHot As Boolean, mDown As Boolean, mUpdating As Boolean, mInShowing As Boolean
         Private mEditor As Control
         Private mEditorItem As RepositoryItem
-        Private ReadOnly mTip As New ToolTip
 
         Friend Sub New(ByVal link As BarItemLink, ByVal kind As LinkViewKind, ByVal ribbon As RibbonControl, ByVal relayout As Action)
             Me.Link = link
@@ -206,7 +195,6 @@ Namespace DevExpress.XtraBars.Ribbon
             If disposing Then
                 RemoveHandler Link.Item.Changed, AddressOf ItemChanged
                 If mEditorItem IsNot Nothing Then RemoveHandler mEditorItem.PropertiesChanged, AddressOf EditorPropertiesChanged
-                mTip.Dispose()
             End If
             MyBase.Dispose(disposing)
         End Sub
@@ -342,7 +330,6 @@ Namespace DevExpress.XtraBars.Ribbon
 
         Private Sub UpdateFromItem()
             Enabled = Link.Item.Enabled
-            mTip.SetToolTip(Me, If(Link.Item.Hint <> "", Link.Item.Hint, Nothing))
             If mEditorItem IsNot CType(If(TryCast(Link.Item, BarEditItem)?.Edit, Nothing), RepositoryItem) Then
                 If mEditor IsNot Nothing Then
                     Controls.Remove(mEditor)
@@ -566,8 +553,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Private ReadOnly mTabRects As New List(Of KeyValuePair(Of RibbonPage, Rectangle))
         Private mRebuildQueued As Boolean
 
-        Public Event SelectedPageChanged As EventHandler
-
         Public Sub New()
             Items = New BarItemCollection(Me)
             SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
@@ -623,7 +608,6 @@ Namespace DevExpress.XtraBars.Ribbon
                 If value Is mSelected Then Return
                 mSelected = value
                 QueueRebuild()
-                RaiseEvent SelectedPageChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -685,7 +669,6 @@ Namespace DevExpress.XtraBars.Ribbon
             Next
             If mSelected IsNot Nothing Then
                 For Each g As RibbonPageGroup In mSelected.Groups
-                    If Not g.Visible Then Continue For
                     Dim gv As New RibbonGroupView(g, Me, AddressOf LayoutViews)
                     mGroupViews.Add(gv)
                     Controls.Add(gv)

@@ -47,7 +47,7 @@ Namespace DevExpress.Utils
     ' A format (FormatType + FormatString) and the text it gives a value.
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class FormatInfo
-        Public Event Changed As EventHandler
+        Friend Event Changed As EventHandler
         Private mType As FormatType = FormatType.None
         Private mString As String = ""
 
@@ -71,14 +71,8 @@ Namespace DevExpress.Utils
             End Set
         End Property
 
-        Public Sub Assign(ByVal other As FormatInfo)
-            mType = other.FormatType
-            mString = other.FormatString
-            RaiseEvent Changed(Me, EventArgs.Empty)
-        End Sub
-
         ' The text shown for a value: Numeric formats numbers, DateTime dates, Custom either.
-        Public Function GetDisplayText(ByVal value As Object) As String
+        Friend Function GetDisplayText(ByVal value As Object) As String
             If value Is Nothing OrElse TypeOf value Is DBNull Then Return ""
             If mString = "" OrElse mType = FormatType.None Then Return Convert.ToString(value, CultureInfo.CurrentCulture)
             Try
@@ -100,20 +94,18 @@ Namespace DevExpress.Utils
 
     Public Class AppearanceOptions
         Public Property UseBackColor As Boolean
-        Public Property UseForeColor As Boolean
         Public Property UseFont As Boolean
         Public Property UseTextOptions As Boolean
     End Class
 
     Public Class TextOptions
         Public Property WordWrap As WordWrap = WordWrap.Default
-        Public Property HAlignment As HorzAlignment = HorzAlignment.Default
     End Class
 
     ' Colours, font and text options of a control part; Changed lets the owner repaint.
     Public Class AppearanceObject
-        Public Event Changed As EventHandler
-        Private mBack As Color = Color.Empty, mFore As Color = Color.Empty, mFont As Font
+        Friend Event Changed As EventHandler
+        Private mBack As Color = Color.Empty, mFont As Font
         Public ReadOnly Property Options As New AppearanceOptions
         Public ReadOnly Property TextOptions As New TextOptions
 
@@ -124,17 +116,6 @@ Namespace DevExpress.Utils
             Set(ByVal value As Color)
                 mBack = value
                 Options.UseBackColor = True
-                RaiseEvent Changed(Me, EventArgs.Empty)
-            End Set
-        End Property
-
-        Public Property ForeColor As Color
-            Get
-                Return mFore
-            End Get
-            Set(ByVal value As Color)
-                mFore = value
-                Options.UseForeColor = True
                 RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
@@ -151,11 +132,10 @@ Namespace DevExpress.Utils
         End Property
 
         ' Puts the set colours and font on a Windows Forms control.
-        Public Sub ApplyTo(ByVal c As Control)
+        Friend Sub ApplyTo(ByVal c As Control)
             If Options.UseBackColor AndAlso Not mBack.IsEmpty Then
                 If mBack.A < 255 AndAlso Not ControlAcceptsTransparent(c) Then c.BackColor = SystemColors.Control Else c.BackColor = mBack
             End If
-            If Options.UseForeColor AndAlso Not mFore.IsEmpty Then c.ForeColor = mFore
             If Options.UseFont AndAlso mFont IsNot Nothing Then c.Font = mFont
         End Sub
 
@@ -168,9 +148,9 @@ Namespace DevExpress.Utils
     ' base64 PNG (or any GDI+ image) data, one image per entry, entries separated by ';'.
     <Serializable, TypeConverter(GetType(ImageCollectionStreamerConverter))>
     Public Class ImageCollectionStreamer
-        Public ReadOnly Property Images As New List(Of Image)
+        Friend ReadOnly Property Images As New List(Of Image)
 
-        Public Shared Function FromString(ByVal s As String) As ImageCollectionStreamer
+        Friend Shared Function FromString(ByVal s As String) As ImageCollectionStreamer
             Dim r As New ImageCollectionStreamer
             For Each part As String In If(s, "").Split(New Char() {";"c, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
                 part = part.Trim()
@@ -193,7 +173,7 @@ Namespace DevExpress.Utils
         End Function
     End Class
 
-    Public Class ImageCollectionStreamerConverter
+    Friend Class ImageCollectionStreamerConverter
         Inherits TypeConverter
         Public Overrides Function CanConvertFrom(ByVal context As ITypeDescriptorContext, ByVal sourceType As Type) As Boolean
             Return sourceType Is GetType(String) OrElse sourceType Is GetType(Byte()) OrElse MyBase.CanConvertFrom(context, sourceType)
@@ -217,8 +197,7 @@ Namespace DevExpress.Utils
         Inherits Component
         Implements ISupportInitialize
 
-        Public ReadOnly Property Images As New List(Of Image)
-        Public Property ImageSize As Size = New Size(16, 16)
+        Friend ReadOnly Property Images As New List(Of Image)
 
         Public Sub New()
         End Sub
@@ -239,7 +218,7 @@ Namespace DevExpress.Utils
             End Set
         End Property
 
-        Public Function GetImage(ByVal index As Integer) As Image
+        Friend Function GetImage(ByVal index As Integer) As Image
             If index < 0 OrElse index >= Images.Count Then Return Nothing
             Return Images(index)
         End Function

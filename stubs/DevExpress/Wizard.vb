@@ -7,7 +7,6 @@ Namespace DevExpress.XtraWizard
     Public Class WizardPageValidatingEventArgs
         Inherits EventArgs
         Public Property Valid As Boolean = True
-        Public Property ErrorText As String = ""
     End Class
 
     Public Delegate Sub WizardPageValidatingEventHandler(ByVal sender As Object, ByVal e As WizardPageValidatingEventArgs)
@@ -42,7 +41,6 @@ Namespace DevExpress.XtraWizard
         Friend Function RaiseValidating() As Boolean
             Dim e As New WizardPageValidatingEventArgs
             RaiseEvent PageValidating(Me, e)
-            If Not e.Valid AndAlso e.ErrorText <> "" Then MessageBox.Show(e.ErrorText, Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return e.Valid
         End Function
 
