@@ -116,6 +116,8 @@ Public Module MainWindow
     Public RegisterShown As Boolean
     Public ProductKeyShown As String
     Public StartMessages As List(Of String)
+    Private oCurrent As frmMain
+    Private iLastReport As Integer = 1000
 
     Public Function Open() As frmMain
         TestHost.Exec("UPDATE CNS_USER SET IS_ONLINE = 0")
@@ -130,12 +132,45 @@ Public Module MainWindow
                                            f.sbSave.PerformClick()
                                        End Sub)
         Dialogs.Handle(Of frmLogin)(AddressOf LogIn)
-        Dim oMain As frmMain = QSReportforMSSQL.My.MyProject.Forms.frmMain
-        oMain.Show()
+        oCurrent = QSReportforMSSQL.My.MyProject.Forms.frmMain
+        oCurrent.Show()
         Application.DoEvents()
         StartMessages = Dialogs.Messages.ToList()
-        Return oMain
+        Return oCurrent
     End Function
+
+    Public Sub Close()
+        QSReportforMSSQL.My.MyProject.Forms.frmMain = Nothing
+        oCurrent = Nothing
+        Dialogs.Reset()
+    End Sub
+
+    ''' <summary>
+    ''' Inserts a report over the Sales sample with five fields (REGION row, PRODUCT column,
+    ''' QUANTITY as Qty data, PRICE hidden data, SOLD filter); an open main window fills its tree again.
+    ''' </summary>
+    Public Function AddReport(ByVal sName As String, Optional ByVal iParent As Integer = 0) As Integer
+        iLastReport += 1
+        Dim id As Integer = iLastReport
+        TestHost.Exec("INSERT INTO CNS_REPORT (ID_REPORT, ID_PARENT, IS_REPORT, STR_REPORT, STR_CONNECTION, STR_TABLE, ID_ORGINAL_USER, ID_CREATE_USER) VALUES (@p0, @p1, 1, @p2, @p3, 'SALES', 1, 1)",
+                      id, iParent, sName, TestHost.SalesConnection)
+        Dim aFields(,) As Object = {{"REGION", "REGION", 3, 1}, {"PRODUCT", "PRODUCT", 4, 1}, {"QUANTITY", "Qty", 1, 1}, {"PRICE", "PRICE", 1, 0}, {"SOLD", "SOLD", 2, 1}}
+        For i As Integer = 0 To 4
+            TestHost.Exec("INSERT INTO CNS_REPORT_FIELDS (ID_REPORT_FIELDS, ID_FIELD_KIND, ID_REPORT, STR_FIELDNAME, STR_ALIAS, IS_VISIBLE) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",
+                          id * 10 + i, aFields(i, 2), id, aFields(i, 0), aFields(i, 1), aFields(i, 3))
+        Next
+        If oCurrent IsNot Nothing Then
+            oCurrent.TORROVELAnalysisDataSet.CNS_REPORT.Clear()
+            oCurrent.CNS_REPORTTableAdapter.Fill(oCurrent.TORROVELAnalysisDataSet.CNS_REPORT)
+        End If
+        Return id
+    End Function
+
+    ''' <summary>Chooses the report in the tree and loads it with the Load button.</summary>
+    Public Sub LoadReport(ByVal id As Integer)
+        oCurrent.tlReport.FocusedNode = oCurrent.tlReport.FindNodeByFieldValue("ID_REPORT2", id)
+        TestHost.Click(oCurrent.bbiLoadReport)
+    End Sub
 
     Public Sub LogIn(ByVal f As frmLogin)
         f.teUserName.Text = "sys"
@@ -181,33 +216,51 @@ Public Module Dialogs
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible Then Continue For
-            If f.GetType().Name = "MessageBoxForm" Then
-                Messages.Add(CStr(Field(f.GetType(), f, "msgbox_text")))
-                Dim aButtons() As Button = CType(Field(f.GetType(), f, "buttons"), Button())
-                Dim oButton As Button = aButtons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.DialogResult = Reply)
-                If oButton Is Nothing Then oButton = aButtons.First(Function(b) b IsNot Nothing)
-                oButton.PerformClick()
-            ElseIf f.GetType().Name = "DialogForm" AndAlso TypeOf Field(f.GetType(), f, "owner") Is FileDialog Then
-                Dim oDialog As Object = Field(f.GetType(), f, "owner")
-                If FileName Is Nothing Then
-                    CType(Field(GetType(FileDialog), oDialog, "cancelButton"), Button).PerformClick()
-                Else
-                    CType(Field(GetType(FileDialog), oDialog, "fileNameComboBox"), ComboBox).Text = FileName
-                    FileName = Nothing
-                    CType(Field(GetType(FileDialog), oDialog, "openSaveButton"), Button).PerformClick()
-                End If
-            ElseIf oHandlers.ContainsKey(f.GetType()) Then
-                Dim aAction As Action(Of Form) = oHandlers(f.GetType())
-                oHandlers.Remove(f.GetType())
-                f.BeginInvoke(New MethodInvoker(Sub() aAction(f)))
-            ElseIf f.Modal Then
-                If Not oSeen.ContainsKey(f) Then oSeen(f) = Now
-                If Now - oSeen(f) > TimeSpan.FromSeconds(10) Then
-                    Messages.Add("Unanswered dialog: " & f.Text)
-                    oSeen.Remove(f)
-                    f.Close()
-                End If
-            End If
+            Try
+                AnswerForm(f)
+            Catch ex As Exception
+                Messages.Add("Dialog not answered: " & ex.ToString())
+                f.Close()
+            End Try
         Next
+    End Sub
+
+    Private Sub AnswerForm(ByVal f As Form)
+        If f.GetType().Name = "MessageBoxForm" Then
+            Messages.Add(CStr(Field(f.GetType(), f, "msgbox_text")))
+            ' Mono's message box buttons answer through their own click handlers (YesClick, NoClick ...).
+            If Field(f.GetType(), f, "msgbox_buttons").ToString().Contains(Reply.ToString()) Then
+                f.GetType().GetMethod(Reply.ToString() & "Click", TestHost.AnyMember Or BindingFlags.IgnoreCase).Invoke(f, {f, EventArgs.Empty})
+            Else
+                CType(Field(f.GetType(), f, "buttons"), Button()).First(Function(b) b IsNot Nothing).PerformClick()
+            End If
+        ElseIf f.GetType().Name = "DialogForm" AndAlso TypeOf Field(f.GetType(), f, "owner") Is FileDialog Then
+            Dim oDialog As Object = Field(f.GetType(), f, "owner")
+            If FileName Is Nothing Then
+                CType(Field(GetType(FileDialog), oDialog, "cancelButton"), Button).PerformClick()
+            Else
+                CType(Field(GetType(FileDialog), oDialog, "fileNameComboBox"), ComboBox).Text = FileName
+                FileName = Nothing
+                CType(Field(GetType(FileDialog), oDialog, "openSaveButton"), Button).PerformClick()
+            End If
+        ElseIf oHandlers.ContainsKey(f.GetType()) Then
+            Dim aAction As Action(Of Form) = oHandlers(f.GetType())
+            oHandlers.Remove(f.GetType())
+            f.BeginInvoke(New MethodInvoker(Sub()
+                                                Try
+                                                    aAction(f)
+                                                Catch ex As Exception
+                                                    Messages.Add("Dialog handler failed: " & ex.ToString())
+                                                    f.Close()
+                                                End Try
+                                            End Sub))
+        ElseIf f.Modal Then
+            If Not oSeen.ContainsKey(f) Then oSeen(f) = Now
+            If Now - oSeen(f) > TimeSpan.FromSeconds(10) Then
+                Messages.Add("Unanswered dialog: " & f.Text)
+                oSeen.Remove(f)
+                f.Close()
+            End If
+        End If
     End Sub
 End Module

@@ -7,21 +7,19 @@
 <TestFixture>
 Public Class MainWindowTests
     Private oMain As frmMain
-    Private Shared iLastReport As Integer = 1000
     Private sStartSkin As String
 
     <OneTimeSetUp>
     Public Sub OpenMainWindow()
         TestHost.Exec("UPDATE CNS_USER SET STR_SKIN = 'Money Twins', STR_LANGUAGE = 'EN' WHERE STR_USER = 'sys'")
-        AddReport("Folder parent")
+        MainWindow.AddReport("Folder parent")
         oMain = MainWindow.Open()
         sStartSkin = oMain.dlfMain.LookAndFeel.SkinName
     End Sub
 
     <OneTimeTearDown>
     Public Sub CloseMainWindow()
-        QSReportforMSSQL.My.MyProject.Forms.frmMain = Nothing
-        Dialogs.Reset()
+        MainWindow.Close()
     End Sub
 
     <SetUp>
@@ -30,33 +28,14 @@ Public Class MainWindowTests
         Dialogs.Reply = DialogResult.Yes
     End Sub
 
-    ''' <summary>Inserts a report with its five fields; the tree is filled again if the window is open.</summary>
-    Private Function AddReport(ByVal sName As String, Optional ByVal iParent As Integer = 0) As Integer
-        iLastReport += 1
-        Dim id As Integer = iLastReport
-        TestHost.Exec("INSERT INTO CNS_REPORT (ID_REPORT, ID_PARENT, IS_REPORT, STR_REPORT, STR_CONNECTION, STR_TABLE, ID_ORGINAL_USER, ID_CREATE_USER) VALUES (@p0, @p1, 1, @p2, @p3, 'SALES', 1, 1)",
-                      id, iParent, sName, TestHost.SalesConnection)
-        Dim aFields(,) As Object = {{"REGION", "REGION", 3, 1}, {"PRODUCT", "PRODUCT", 4, 1}, {"QUANTITY", "Qty", 1, 1}, {"PRICE", "PRICE", 1, 0}, {"SOLD", "SOLD", 2, 1}}
-        For i As Integer = 0 To 4
-            TestHost.Exec("INSERT INTO CNS_REPORT_FIELDS (ID_REPORT_FIELDS, ID_FIELD_KIND, ID_REPORT, STR_FIELDNAME, STR_ALIAS, IS_VISIBLE) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",
-                          id * 10 + i, aFields(i, 2), id, aFields(i, 0), aFields(i, 1), aFields(i, 3))
-        Next
-        If oMain IsNot Nothing Then
-            oMain.TORROVELAnalysisDataSet.CNS_REPORT.Clear()
-            oMain.CNS_REPORTTableAdapter.Fill(oMain.TORROVELAnalysisDataSet.CNS_REPORT)
-        End If
-        Return id
-    End Function
-
     Private Sub Focus(ByVal id As Integer)
         oMain.tlReport.FocusedNode = oMain.tlReport.FindNodeByFieldValue("ID_REPORT2", id)
     End Sub
 
     ''' <summary>A new report, chosen in the tree and loaded with the Load button.</summary>
     Private Function LoadNewReport(Optional ByVal sName As String = "Sales") As Integer
-        Dim id As Integer = AddReport(sName)
-        Focus(id)
-        TestHost.Click(oMain.bbiLoadReport)
+        Dim id As Integer = MainWindow.AddReport(sName)
+        MainWindow.LoadReport(id)
         Return id
     End Function
 
@@ -101,7 +80,7 @@ Public Class MainWindowTests
     <Test>
     Public Sub TreeShowsReportsUnderTheirParentsAndUserSkinIsApplied()
         Dim idParent As Integer = CInt(TestHost.Scalar("SELECT ID_REPORT FROM CNS_REPORT WHERE STR_REPORT = 'Folder parent'"))
-        Dim idChild As Integer = AddReport("Child report", idParent)
+        Dim idChild As Integer = MainWindow.AddReport("Child report", idParent)
         Dim oNode As DevExpress.XtraTreeList.Nodes.TreeListNode = oMain.tlReport.FindNodeByFieldValue("ID_REPORT2", idChild)
         Assert.AreEqual("Child report", oNode.GetValue(1))
         Assert.AreEqual(idParent, oNode.ParentNode.GetValue(18))
@@ -130,7 +109,7 @@ Public Class MainWindowTests
     <Test>
     Public Sub ComparePanelLoadsReportsIntoTheCompareGridAndChart()
         Dim idMain As Integer = LoadNewReport("Main one")
-        Dim idCompare As Integer = AddReport("Compared one")
+        Dim idCompare As Integer = MainWindow.AddReport("Compared one")
         Focus(idCompare)
         Try
             TestHost.Click(oMain.bciShowCompare)
@@ -208,7 +187,7 @@ Public Class MainWindowTests
     <Test>
     Public Sub DeleteReportLeavesTheGridAloneForAnotherReport()
         LoadNewReport()
-        Dim idOther As Integer = AddReport("Other")
+        Dim idOther As Integer = MainWindow.AddReport("Other")
         TestHost.CallPrivate(oMain, "DeleteReport", idOther)
         Assert.AreEqual(0, CInt(TestHost.Scalar("SELECT COUNT(*) FROM CNS_REPORT WHERE ID_REPORT = @p0", idOther)))
         Assert.AreEqual(5, Pivot.Fields.Count)
@@ -274,7 +253,7 @@ Public Class MainWindowTests
 
     <Test>
     Public Sub CreateSelectStringSelectsTheStoredFieldsUnderTheirAliases()
-        Dim id As Integer = AddReport("Select")
+        Dim id As Integer = MainWindow.AddReport("Select")
         Focus(id)
         Assert.AreEqual("SELECT [REGION] AS [REGION], [PRODUCT] AS [PRODUCT], [QUANTITY] AS [Qty], [PRICE] AS [PRICE], [SOLD] AS [SOLD] FROM SALES",
                         TestHost.CallPrivate(oMain, "CreateSelectString", id))
@@ -453,5 +432,28 @@ Public Class MainWindowTests
                 Threading.Thread.Sleep(100)
             End Try
         Next
+    End Sub
+
+    '---------------------------------------------------------------- new report wizard
+    <Test>
+    Public Sub NewReportWizardSavesTheReportAndItsChosenFields()
+        Dialogs.Handle(Of frmAddReport)(Sub(f)
+                                            WizardTests.GoToFields(f, "SALES")
+                                            f.gvFields.SetRowCellValue(WizardTests.RowOf(f, "PRICE"), "SELECTED", "False")
+                                            f.gvFields.SetRowCellValue(WizardTests.RowOf(f, "QUANTITY"), "ALIAS", "Qty")
+                                            WizardTests.GoNext(f)
+                                            f.teReportName.Text = "Wizard report"
+                                            WizardTests.GoNext(f)
+                                            WizardTests.GoNext(f)
+                                        End Sub)
+        TestHost.Click(oMain.bbiNewReport)
+        CollectionAssert.AreEqual({"The report has been saved."}, Dialogs.Messages)
+        Dim id As Integer = CInt(TestHost.Scalar("SELECT ID_REPORT FROM CNS_REPORT WHERE STR_REPORT = 'Wizard report'"))
+        Assert.AreEqual("ID 2 1, PRODUCT 3 1, Qty 2 1, REGION 3 1, SOLD 4 1", FieldRows(id))
+        Assert.AreEqual("SALES", TestHost.Scalar("SELECT STR_TABLE FROM CNS_REPORT WHERE ID_REPORT = @p0", id))
+        StringAssert.Contains("Initial Catalog=Sales", CStr(TestHost.Scalar("SELECT STR_CONNECTION FROM CNS_REPORT WHERE ID_REPORT = @p0", id)))
+        MainWindow.LoadReport(id)
+        Assert.AreEqual("Wizard report", oMain.bsiReportInfo.Caption)
+        Assert.AreEqual(PivotArea.ColumnArea, Pivot.Fields("SOLD").Area)
     End Sub
 End Class
