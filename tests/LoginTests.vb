@@ -34,4 +34,14 @@ Public Class LoginTests
         StringAssert.Contains("password does not matching", Dialogs.Messages(1))
         StringAssert.Contains("online", Dialogs.Messages(2))
     End Sub
+
+    <Test>
+    Public Sub CancelLeavesTheLoginDialogWithoutLoggingIn()
+        Using f As New frmLogin
+            f.Show()
+            f.sbCancel.PerformClick()
+            Assert.AreEqual(DialogResult.Cancel, f.DialogResult)
+        End Using
+        Assert.AreEqual(0, TestHost.Scalar("SELECT IS_ONLINE FROM CNS_USER WHERE STR_USER = 'sys'"))
+    End Sub
 End Class
