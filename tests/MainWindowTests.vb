@@ -223,7 +223,6 @@ Public Class MainWindowTests
         Assert.AreEqual(True, oMain.beiShowRowGrandTotals.EditValue)
         TestHost.Edit(oMain.beiShowRowGrandTotals, False)
         Assert.IsFalse(Pivot.OptionsView.ShowRowGrandTotals)
-        Application.DoEvents()
         Assert.AreEqual(iRows - 1, Pivot.Cells.RowCount)
     End Sub
 

@@ -340,12 +340,14 @@ Namespace DevExpress.XtraPivotGrid
 
         Public ReadOnly Property RowCount As Integer
             Get
+                mOwner.EnsureData()
                 Return mOwner.Data.Rows.Count
             End Get
         End Property
 
         Public ReadOnly Property ColumnCount As Integer
             Get
+                mOwner.EnsureData()
                 Return mOwner.Data.Columns.Count
             End Get
         End Property
