@@ -270,8 +270,7 @@ Namespace DevExpress.XtraBars
     End Class
 
     Public Class BarItemLinkCollection
-        Inherits ObjectModel.Collection(Of BarItemLink)
-        Friend Event CollectionChanged As EventHandler
+        Inherits ObjectModel.ObservableCollection(Of BarItemLink)
 
         Public Overloads Function Add(ByVal item As BarItem) As BarItemLink
             Return Add(item, False)
@@ -283,18 +282,6 @@ Namespace DevExpress.XtraBars
             Return l
         End Function
 
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As BarItemLink)
-            MyBase.InsertItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub RemoveItem(ByVal index As Integer)
-            MyBase.RemoveItem(index)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
     End Class
 
 End Namespace

@@ -83,8 +83,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class EditorButtonCollection
-        Inherits ObjectModel.Collection(Of EditorButton)
-        Friend Event CollectionChanged As EventHandler
+        Inherits ObjectModel.ObservableCollection(Of EditorButton)
 
         Public Sub AddRange(ByVal buttons As EditorButton())
             For Each b As EditorButton In buttons
@@ -92,22 +91,6 @@ Namespace DevExpress.XtraEditors.Controls
             Next
         End Sub
 
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As EditorButton)
-            MyBase.InsertItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub RemoveItem(ByVal index As Integer)
-            MyBase.RemoveItem(index)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As EditorButton)
-            MyBase.SetItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     Public Class ButtonPressedEventArgs
@@ -122,8 +105,7 @@ Namespace DevExpress.XtraEditors.Controls
 
     ' The items of a combo box editor; CollectionChanged lets open editors refill their lists.
     Public Class ComboBoxItemCollection
-        Inherits ObjectModel.Collection(Of Object)
-        Friend Event CollectionChanged As EventHandler
+        Inherits ObjectModel.ObservableCollection(Of Object)
 
         Public Sub AddRange(ByVal items As Object())
             For Each o As Object In items
@@ -131,22 +113,6 @@ Namespace DevExpress.XtraEditors.Controls
             Next
         End Sub
 
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As Object)
-            MyBase.InsertItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub RemoveItem(ByVal index As Integer)
-            MyBase.RemoveItem(index)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As Object)
-            MyBase.SetItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     ' A column of a look-up editor's drop-down list.

@@ -39,8 +39,7 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class RibbonPageGroupCollection
-        Inherits ObjectModel.Collection(Of RibbonPageGroup)
-        Friend Event CollectionChanged As EventHandler
+        Inherits ObjectModel.ObservableCollection(Of RibbonPageGroup)
 
         Public Sub AddRange(ByVal groups As RibbonPageGroup())
             For Each g As RibbonPageGroup In groups
@@ -48,18 +47,6 @@ Namespace DevExpress.XtraBars.Ribbon
             Next
         End Sub
 
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As RibbonPageGroup)
-            MyBase.InsertItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub RemoveItem(ByVal index As Integer)
-            MyBase.RemoveItem(index)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     ' A tab of the ribbon; Text is its caption, Groups its content.
@@ -107,8 +94,7 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class RibbonPageCollection
-        Inherits ObjectModel.Collection(Of RibbonPage)
-        Friend Event CollectionChanged As EventHandler
+        Inherits ObjectModel.ObservableCollection(Of RibbonPage)
 
         Public Sub AddRange(ByVal pages As RibbonPage())
             For Each p As RibbonPage In pages
@@ -116,18 +102,6 @@ Namespace DevExpress.XtraBars.Ribbon
             Next
         End Sub
 
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As RibbonPage)
-            MyBase.InsertItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub RemoveItem(ByVal index As Integer)
-            MyBase.RemoveItem(index)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     Public Class RibbonQuickAccessToolbar

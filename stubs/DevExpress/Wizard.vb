@@ -159,8 +159,7 @@ Namespace DevExpress.XtraWizard
     End Class
 
     Public Class WizardPageCollection
-        Inherits ObjectModel.Collection(Of BaseWizardPage)
-        Friend Event CollectionChanged As EventHandler
+        Inherits ObjectModel.ObservableCollection(Of BaseWizardPage)
 
         Public Sub AddRange(ByVal pages As BaseWizardPage())
             For Each p As BaseWizardPage In pages
@@ -168,14 +167,6 @@ Namespace DevExpress.XtraWizard
             Next
         End Sub
 
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As BaseWizardPage)
-            MyBase.InsertItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub RemoveItem(ByVal index As Integer)
-            MyBase.RemoveItem(index)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     Public Class WizardControl
