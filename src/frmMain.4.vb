@@ -99,14 +99,10 @@ Partial Public Class frmMain
     End Function
 
     Public Sub SendEmailMessage(ByVal sTo As String, ByVal sFrom As String, ByVal sSubject As String, ByVal sBody As String, ByVal sAttachment As String)
-        Dim mMessage As New System.Net.Mail.MailMessage(sFrom, sTo, sSubject, sBody)
-        If sAttachment <> "" Then mMessage.Attachments.Add(New System.Net.Mail.Attachment(sAttachment))
-        Dim sClient As New System.Net.Mail.SmtpClient(My.Settings.SmtpHost, My.Settings.SmtpPort)
-        Try
+        Using mMessage As New System.Net.Mail.MailMessage(sFrom, sTo, sSubject, sBody), sClient As New System.Net.Mail.SmtpClient(My.Settings.SmtpHost, My.Settings.SmtpPort)
+            If sAttachment <> "" Then mMessage.Attachments.Add(New System.Net.Mail.Attachment(sAttachment))
             sClient.Send(mMessage)
-        Finally
-            mMessage.Dispose()
-        End Try
+        End Using
     End Sub
 #End Region
 
