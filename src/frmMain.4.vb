@@ -28,7 +28,7 @@ Partial Public Class frmMain
                 ' OK continues loading; any other result closes the form.
                 If frmReg.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Else
-                    Me.Close()
+                    AddHandler Me.Shown, Sub() Me.Close()
                 End If
             End If
             'load report list
@@ -50,7 +50,7 @@ Partial Public Class frmMain
             Dim frmLoginBox As New frmLogin
             ' Finally runs even when the Try block failed or the registration dialog closed the
             ' form, so the login dialog is always shown; Cancel there closes the form.
-            If frmLoginBox.ShowDialog = Windows.Forms.DialogResult.Cancel Then Me.Close()
+            If frmLoginBox.ShowDialog = Windows.Forms.DialogResult.Cancel Then AddHandler Me.Shown, Sub() Me.Close()
             'if user has custom color theme, load it
             If sCurrentUserSkin <> Nothing Then dlfMain.LookAndFeel.SetSkinStyle(sCurrentUserSkin)
             'set UI culture according to language saved in settings

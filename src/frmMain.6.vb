@@ -186,6 +186,7 @@ Partial Public Class frmMain
             ViewType.CandleStick,
             ViewType.Bubble
         }
+        repbeiChartType.Items.Clear()
         For Each chartViewType As ViewType In [Enum].GetValues(GetType(ViewType))
             If Array.IndexOf(unsuitableTypes, chartViewType) < 0 Then
                 ' Every branch of this Select Case is empty, so it filters nothing. Each type
@@ -225,8 +226,6 @@ Partial Public Class frmMain
                     Case ViewType.StepLine
                     Case ViewType.StepLine3D
                 End Select
-                ' The list is not cleared first, so each call appends every type again.
-                ' LoadChartCompare adds to this same repbeiChartType.
                 repbeiChartType.Items.Add(chartViewType)
             End If
         Next chartViewType
@@ -264,6 +263,7 @@ Partial Public Class frmMain
             ViewType.CandleStick,
             ViewType.Bubble
         }
+        repbeiChartType.Items.Clear()
         For Each chartViewType As ViewType In [Enum].GetValues(GetType(ViewType))
             If Array.IndexOf(unsuitableTypes, chartViewType) < 0 Then
                 Select Case chartViewType

@@ -107,7 +107,7 @@ Module mdlTORROVELAnalysis
 
                 If dOnline Then
                     MessageBox.Show(sUser & " is currently seems online or didn't shutdown safely. ", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Else
+                ElseIf CheckUserLogin = 1 Then
                     dCmd.CommandText = "UPDATE CNS_USER SET IS_ONLINE = 1 WHERE STR_USER = @User"
                     dCmd.ExecuteNonQuery()
                 End If

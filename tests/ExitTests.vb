@@ -36,4 +36,20 @@ Public Class ExitTests
         Assert.IsTrue(oMain.IsDisposed)
         Assert.AreEqual(1, Dialogs.Messages.Count, String.Join(" | ", Dialogs.Messages))
     End Sub
+
+    <TestCase(True, False), TestCase(False, True), Order(3)>
+    Public Sub CancelInAStartDialogClosesTheMainWindowOnceShown(ByVal bCancelRegistration As Boolean, ByVal bCancelLogin As Boolean)
+        Dialogs.Reset()
+        Dialogs.Handle(Of frmRegister)(Sub(f)
+                                           f.beLicenceFile.Text = Path.Combine(TestHost.DataDir, "licence.txt")
+                                           If bCancelRegistration Then f.sbCancel.PerformClick() Else f.sbSave.PerformClick()
+                                       End Sub)
+        Dialogs.Handle(Of frmLogin)(Sub(f) If bCancelLogin Then f.sbCancel.PerformClick() Else MainWindow.LogIn(f))
+        Using f As New frmMain
+            f.Show()
+            Application.DoEvents()
+            Assert.IsTrue(f.IsDisposed)
+        End Using
+        Assert.IsEmpty(Dialogs.Messages)
+    End Sub
 End Class

@@ -26,7 +26,7 @@ Public Class LoginTests
     Public Sub CheckUserLoginRefusesUnknownUserAndWrongPasswordAndWarnsWhenOnline()
         Assert.AreEqual(CInt(UserLoginStatus.InvalidUserName), CheckUserLogin("nobody", "x"))
         Assert.AreEqual(CInt(UserLoginStatus.WrongPassword), CheckUserLogin("sys", "wrong"))
-        TestHost.Exec("UPDATE CNS_USER SET IS_ONLINE = 0")
+        Assert.AreEqual(0, TestHost.Scalar("SELECT IS_ONLINE FROM CNS_USER WHERE STR_USER = 'sys'"))
         Assert.AreEqual(CInt(UserLoginStatus.NoError), CheckUserLogin("sys", "sys"))
         Assert.AreEqual(CInt(UserLoginStatus.NoError), CheckUserLogin("sys", "sys"))
         Assert.AreEqual(3, Dialogs.Messages.Count)

@@ -116,6 +116,7 @@ Public Class MainWindowTests
             Assert.AreEqual(SplitPanelVisibility.Both, oMain.sccContainer.PanelVisibility)
             Assert.AreEqual(PivotArea.RowArea, oMain.pgcReportCompare.Fields("REGION").Area)
             CollectionAssert.Contains(ChartValues(oMain.pgcReportCompare), 20.0)
+            CollectionAssert.AllItemsAreUnique(oMain.repbeiChartType.Items)
             Assert.AreSame(oMain.pgcReportCompare, CType(TestHost.Member(oMain, "ccReportCompare"), ChartControl).DataSource)
             Assert.AreEqual(idMain, iCurrentReportID)
             oMain.pgcReportCompare.DataSource = Nothing
@@ -263,8 +264,10 @@ Public Class MainWindowTests
 
     '---------------------------------------------------------------- chart
     <Test>
-    Public Sub ChartOptionsReachBothGridsAndCharts()
-        LoadNewReport()
+    Public Sub ChartOptionsReachBothGridsAndChartsAndTheTypeListHoldsEachTypeOnce()
+        MainWindow.LoadReport(LoadNewReport())
+        CollectionAssert.AllItemsAreUnique(oMain.repbeiChartType.Items)
+        CollectionAssert.Contains(oMain.repbeiChartType.Items, ViewType.Bar3D)
         Dim ccReport As ChartControl = CType(TestHost.Member(oMain, "ccReport"), ChartControl)
         Dim aItems() As DevExpress.XtraBars.BarCheckItem = {oMain.bciChartDataVertical, oMain.bciShowPointLabels, oMain.bciSelecetionOnly, oMain.bciShowRowTotalsInChart, oMain.bciShowColumnTotalsInChart, oMain.bciShowRowGrandTotalsInChart, oMain.bciShowColumnGrandTotalsInChart}
         Dim aBefore() As Boolean = aItems.Select(Function(i) i.Checked).ToArray()
