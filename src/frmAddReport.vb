@@ -20,7 +20,7 @@ Public Class frmAddReport
 
     Private Sub frmAddReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Thread.CurrentThread.CurrentUICulture = New CultureInfo(sUserLanguage)
+        Thread.CurrentThread.CurrentUICulture = New CultureInfo(If(sUserLanguage, String.Empty))
         If sUserLanguage <> Nothing Then SetCultureUI(sUserLanguage)
         ' TMP_FIELD feeds the field grid, and CNS_FIELD_KIND feeds the lookup that shows the field
         ' kind names. Both adapters clear their table before filling.
@@ -106,6 +106,7 @@ Public Class frmAddReport
 
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MessageBox.Show(Rmngr.GetString("_msg_t_cannotreachsqlserverserror"), Rmngr.GetString("_msg_c_error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             WriteToErrorLog(ex.ToString, "cbeSQLServerName_ButtonClick")
         End Try
@@ -190,6 +191,7 @@ Public Class frmAddReport
                     clbcTables.Refresh()
                 Loop
             End If
+            dbAdvCon.Close()
 
         Catch ex As Exception
             MessageBox.Show(Rmngr.GetString("_msg_t_cannotreadtablenameserror"), Rmngr.GetString("_msg_c_error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -256,6 +258,7 @@ Public Class frmAddReport
             ' SaveReport reads TMP_FIELD from the database, not from this dataset, so every grid
             ' change has to be written back before the save.
             Me.TMP_FIELDTableAdapter.Update(TORROVELAnalysisDataSet)
+            dbAdvCon.Close()
 
         Catch ex As Exception
             MessageBox.Show(Rmngr.GetString("_msg_t_cannotreadfieldserror"), Rmngr.GetString("_msg_c_error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -300,7 +303,7 @@ Public Class frmAddReport
     End Function
 
     Private Sub wp5Report_PageValidating(ByVal sender As Object, ByVal e As DevExpress.XtraWizard.WizardPageValidatingEventArgs) Handles wp5Report.PageValidating
-        SaveReport()
+        e.Valid = SaveReport()
     End Sub
 
     ''' <summary>
@@ -308,7 +311,7 @@ Public Class frmAddReport
     ''' of selected fields is read on a second connection because a connection with an open reader
     ''' cannot run other commands.
     ''' </summary>
-    Private Sub SaveReport()
+    Private Function SaveReport() As Boolean
         Dim dbTrans As SqlTransaction
         Dim dbAdvConLocal As New SqlConnection(sLocalConnection)
         Dim cmdInsertReport As New SqlCommand("", dbAdvConLocal)
@@ -410,6 +413,7 @@ Public Class frmAddReport
                 Loop
             End If
             dbTrans.Commit()
+            SaveReport = True
 
             MessageBox.Show(Rmngr.GetString("_msg_t_reportsavedsuccesfullyinfo"), Rmngr.GetString("_msg_c_info"), MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -422,7 +426,7 @@ Public Class frmAddReport
             Try
                 dbTrans.Rollback()
             Catch exRollback As Exception
-                WriteToErrorLog(eX.ToString, "SaveReport")
+                WriteToErrorLog(exRollback.ToString, "SaveReport")
                 MessageBox.Show(Rmngr.GetString("_msg_t_rollbackerror"), Rmngr.GetString("_msg_c_error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
@@ -436,5 +440,5 @@ Public Class frmAddReport
             cmdInsertReport = Nothing
 
         End Try
-    End Sub
+    End Function
 End Class

@@ -59,7 +59,7 @@ Partial Class frmLogin
         '
         'teUserPassword
         '
-        Me.teUserPassword.EditValue = "sys"
+        Me.teUserPassword.EditValue = ""
         Me.teUserPassword.EnterMoveNextControl = True
         Me.teUserPassword.Location = New System.Drawing.Point(244, 76)
         Me.teUserPassword.Name = "teUserPassword"

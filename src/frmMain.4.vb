@@ -54,7 +54,7 @@ Partial Public Class frmMain
             'if user has custom color theme, load it
             If sCurrentUserSkin <> Nothing Then dlfMain.LookAndFeel.SetSkinStyle(sCurrentUserSkin)
             'set UI culture according to language saved in settings
-            Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo(sUserLanguage)
+            Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo(If(sUserLanguage, String.Empty))
             If sUserLanguage <> Nothing Then SetCulture(sUserLanguage)
             tlReport.ExpandAll()
             Me.WindowState = FormWindowState.Maximized
@@ -162,6 +162,7 @@ Partial Public Class frmMain
             ' Callers get an empty string on failure, after the error has been shown and logged.
             Return ""
         Finally
+            sqlCon.Close()
             dtReader = Nothing
             sqlCon = Nothing
             sqlCom = Nothing
@@ -221,6 +222,7 @@ Partial Public Class frmMain
             MessageBox.Show(Rmngr.GetString("_msg_t_reportloaderror"), Rmngr.GetString("_msg_c_error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             WriteToErrorLog(ex.ToString, "LoadReport")
         Finally
+            sqlCon.Close()
             ' These run whether or not the load succeeded, so the current report ID always follows
             ' the selected node.
             iCurrentReportID = nNode.GetValue(18)
@@ -285,6 +287,7 @@ Partial Public Class frmMain
             MessageBox.Show(Rmngr.GetString("_msg_t_reportloaderror"), Rmngr.GetString("_msg_c_error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             WriteToErrorLog(ex.ToString, "LoadReportCompare")
         Finally
+            sqlCon.Close()
             Me.Cursor = Cursors.Arrow
         End Try
     End Sub

@@ -75,6 +75,7 @@ Partial Public Class frmMain
             WriteToErrorLog(ex.ToString, "SetFieldsArea")
         Finally
             Cursor = Cursors.Arrow
+            cnFields.Close()
 
 
             drFields = Nothing
@@ -131,6 +132,7 @@ Partial Public Class frmMain
         Finally
 
             Cursor = Cursors.Arrow
+            cnFields.Close()
 
             drFields = Nothing
             cnFields = Nothing
@@ -339,7 +341,7 @@ Partial Public Class frmMain
             Try
                 trnSaveInsert.Rollback()
             Catch exp As Exception
-                WriteToErrorLog(ex.ToString, "SaveReportAs")
+                WriteToErrorLog(exp.ToString, "SaveReportAs")
                 MessageBox.Show(Rmngr.GetString("_msg_t_rollbackerror"), Rmngr.GetString("_msg_c_error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Finally

@@ -16,7 +16,7 @@ Partial Public Class frmMain
         Dim cn As New SqlConnection(sLocalConnection)
         Try
             ' Exit Sub inside Try still runs Finally, so even this early exit closes the
-            ' unopened connection and sets bXmlLoaded to True.
+            ' unopened connection.
             If nNode.GetValue(0).GetType().Name = "DBNull" Then Exit Sub
             Me.Cursor = Cursors.WaitCursor
             cn.Open()
@@ -35,6 +35,9 @@ Partial Public Class frmMain
                   cm.ExecuteScalar(), Byte())
                 Dim ms As New MemoryStream(lByteArray)
                 pgcReport.RestoreLayoutFromStream(ms)
+                ' bXmlLoaded is set only when the layout was restored. bbiSecureExit uses it to
+                ' choose between the XML save prompt and the field-region save prompt.
+                bXmlLoaded = True
             End Using
 
         Catch ex As Exception
@@ -45,10 +48,6 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Arrow
             cn.Close()
             cn = Nothing
-            ' bXmlLoaded is set here after every attempt, whether the layout loaded, failed or
-            ' was skipped. bbiSecureExit uses it to choose between the XML save prompt and the
-            ' field-region save prompt.
-            bXmlLoaded = True
         End Try
     End Sub
     '################################################################################################
@@ -148,7 +147,7 @@ Partial Public Class frmMain
             Try
                 ts.Rollback()
             Catch ex1 As Exception
-                WriteToErrorLog(ex.ToString, "SaveReport")
+                WriteToErrorLog(ex1.ToString, "SaveReport")
                 MessageBox.Show(rmngr.GetString("_msg_t_rollbackerror"), rmngr.GetString("_msg_c_error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Finally

@@ -61,7 +61,7 @@ Public Class frmRegister
     End Sub
 
     Private Sub frmRegister_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Thread.CurrentThread.CurrentUICulture = New CultureInfo(sUserLanguage)
+        Thread.CurrentThread.CurrentUICulture = New CultureInfo(If(sUserLanguage, String.Empty))
 
         If sUserLanguage <> Nothing Then
             SetCultureUI(sUserLanguage)

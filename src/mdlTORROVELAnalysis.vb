@@ -9,10 +9,12 @@ Module mdlTORROVELAnalysis
 #Region "Get Id Func"
     Public Function GetIdFromCounter(ByVal TableName As String) As Integer
 
+        Dim dCnn As New SqlConnection(sLocalConnection)
         Try
-            Dim dCnn As New SqlConnection(sLocalConnection)
             dCnn.Open()
-            Dim dCmd As New SqlCommand("SELECT INT_COUNTER FROM CNS_COUNTER WHERE STR_TABLE = @TableName", dCnn)
+            ' The update lock holds the counter row until Commit, so a second client waits and then
+            ' reads the counter this one wrote.
+            Dim dCmd As New SqlCommand("SELECT INT_COUNTER FROM CNS_COUNTER WITH (UPDLOCK) WHERE STR_TABLE = @TableName", dCnn, dCnn.BeginTransaction())
             dCmd.Parameters.AddWithValue("@TableName", If(TableName, String.Empty))
             Dim dTbl As SqlDataReader
             dTbl = dCmd.ExecuteReader
@@ -29,6 +31,7 @@ Module mdlTORROVELAnalysis
 
             dCmd.CommandText = "UPDATE CNS_COUNTER SET INT_COUNTER = " & vID & " WHERE STR_TABLE = @TableName"
             dCmd.ExecuteNonQuery()
+            dCmd.Transaction.Commit()
             dCnn.Close()
 
             dCnn = Nothing
@@ -38,6 +41,7 @@ Module mdlTORROVELAnalysis
             GetIdFromCounter = vID
 
         Catch ex As Exception
+            dCnn.Close()
             MessageBox.Show("Get ID error.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             WriteToErrorLog(ex.ToString, "GetIdFromCounter")
             GetIdFromCounter = 0
@@ -58,7 +62,7 @@ Module mdlTORROVELAnalysis
             pYear = DatePart(DateInterval.Year, DT)
             pMonth = DatePart(DateInterval.Month, DT)
             pDay = DatePart(DateInterval.Day, DT)
-            pTime = Right$(DT, 9)
+            pTime = DT.ToString(" HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
             ConvertToSQLDateTime = pYear & "-" & pMonth & "-" & pDay & pTime
 
         Catch ex As Exception
@@ -118,6 +122,7 @@ Module mdlTORROVELAnalysis
                 dCmd = Nothing
 
             Catch ex As Exception
+                dCnn.Close()
                 MessageBox.Show("User login error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 WriteToErrorLog(ex.ToString, "CheckUserLogin")
                 CheckUserLogin = 0

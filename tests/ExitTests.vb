@@ -39,6 +39,7 @@ Public Class ExitTests
 
     <TestCase(True, False), TestCase(False, True), Order(3)>
     Public Sub CancelInAStartDialogClosesTheMainWindowOnceShown(ByVal bCancelRegistration As Boolean, ByVal bCancelLogin As Boolean)
+        sUserLanguage = Nothing
         Dialogs.Reset()
         Dialogs.Handle(Of frmRegister)(Sub(f)
                                            f.beLicenceFile.Text = Path.Combine(TestHost.DataDir, "licence.txt")

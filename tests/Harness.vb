@@ -149,11 +149,11 @@ Public Module MainWindow
     ''' Inserts a report over the Sales sample with five fields (REGION row, PRODUCT column,
     ''' QUANTITY as Qty data, PRICE hidden data, SOLD filter); an open main window fills its tree again.
     ''' </summary>
-    Public Function AddReport(ByVal sName As String, Optional ByVal iParent As Integer = 0) As Integer
+    Public Function AddReport(ByVal sName As String, Optional ByVal iParent As Integer = 0, Optional ByVal sConnection As String = TestHost.SalesConnection) As Integer
         iLastReport += 1
         Dim id As Integer = iLastReport
         TestHost.Exec("INSERT INTO CNS_REPORT (ID_REPORT, ID_PARENT, IS_REPORT, STR_REPORT, STR_CONNECTION, STR_TABLE, ID_ORGINAL_USER, ID_CREATE_USER) VALUES (@p0, @p1, 1, @p2, @p3, 'SALES', 1, 1)",
-                      id, iParent, sName, TestHost.SalesConnection)
+                      id, iParent, sName, sConnection)
         Dim aFields(,) As Object = {{"REGION", "REGION", 3, 1}, {"PRODUCT", "PRODUCT", 4, 1}, {"QUANTITY", "Qty", 1, 1}, {"PRICE", "PRICE", 1, 0}, {"SOLD", "SOLD", 2, 1}}
         For i As Integer = 0 To 4
             TestHost.Exec("INSERT INTO CNS_REPORT_FIELDS (ID_REPORT_FIELDS, ID_FIELD_KIND, ID_REPORT, STR_FIELDNAME, STR_ALIAS, IS_VISIBLE) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",

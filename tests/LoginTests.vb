@@ -11,6 +11,7 @@ Public Class LoginTests
     <Test>
     Public Sub LoginFormAcceptsSysAndMarksUserOnline()
         Using f As New frmLogin
+            Assert.AreEqual("", f.teUserPassword.Text)
             f.teUserName.Text = "sys"
             f.teUserPassword.Text = "sys"
             f.Show()

@@ -131,6 +131,24 @@ Public Class MainWindowTests
     End Sub
 
     <Test>
+    Public Sub LoadAndCompareGiveBackTheirConnections()
+        ' With one connection to a pool, a connection that a load keeps stops the next load.
+        Const sOne As String = ";Max Pool Size=1;Connect Timeout=2"
+        Dim id As Integer = MainWindow.AddReport("One connection", 0, TestHost.SalesConnection & sOne)
+        sLocalConnection = TestHost.ConnectionString & sOne
+        Try
+            MainWindow.LoadReport(id)
+            MainWindow.LoadReport(id)
+            TestHost.Click(oMain.bciShowCompare)
+            TestHost.Click(oMain.bbiLoadReport)
+            TestHost.Click(oMain.bciShowCompare)
+        Finally
+            sLocalConnection = TestHost.ConnectionString
+        End Try
+        Assert.AreEqual(2, Dialogs.Messages.Count, String.Join(" | ", Dialogs.Messages))
+    End Sub
+
+    <Test>
     Public Sub SaveReportStoresFieldAreasAndVisibility()
         Dim id As Integer = LoadNewReport()
         Pivot.Fields("REGION").Area = PivotArea.ColumnArea

@@ -17,6 +17,20 @@ Public Class ModuleTests
     End Sub
 
     <Test>
+    Public Sub GetIdFromCounterNeverHandsOneIdToTwoClients()
+        Dim lIds As New Concurrent.ConcurrentBag(Of Integer)
+        Dim aClients() As Threading.Thread = Enumerable.Range(0, 2).Select(Function(t) New Threading.Thread(Sub()
+                                                                                                                 For i As Integer = 1 To 25
+                                                                                                                     lIds.Add(GetIdFromCounter("CNS_REPORT"))
+                                                                                                                 Next
+                                                                                                             End Sub)).ToArray()
+        Array.ForEach(aClients, Sub(t) t.Start())
+        Array.ForEach(aClients, Sub(t) t.Join())
+        Assert.AreEqual(50, lIds.Distinct().Count())
+        Assert.IsEmpty(Dialogs.Messages)
+    End Sub
+
+    <Test>
     Public Sub GetIdFromCounterGivesZeroAndSaysSoWhenTheDatabaseIsUnreachable()
         Try
             sLocalConnection = "Data Source=127.0.0.1,1;Initial Catalog=QSReportsforSQL;User ID=sa;Password=QSReport1;Connect Timeout=3"
@@ -31,5 +45,8 @@ Public Class ModuleTests
     Public Sub ConvertToSQLDateTimeWritesYearMonthDayAndTime()
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
         Assert.AreEqual("2026-1-5 09:05:07", ConvertToSQLDateTime(New DateTime(2026, 1, 5, 9, 5, 7)))
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Assert.AreEqual("2026-1-5 21:05:07", ConvertToSQLDateTime(New DateTime(2026, 1, 5, 21, 5, 7)))
+        Assert.AreEqual("2026-1-5 00:00:00", ConvertToSQLDateTime(New DateTime(2026, 1, 5)))
     End Sub
 End Class

@@ -47,6 +47,7 @@ Public Class WizardTests
 
     <Test>
     Public Sub FillTableFieldsGivesEachColumnTheKindOfItsType()
+        sUserLanguage = Nothing
         Using f As frmAddReport = OpenOnKinds()
             Dim aKinds() As Integer = {"I", "F", "V", "D", "N"}.Select(Function(c) CInt(f.gvFields.GetRowCellValue(RowOf(f, c), "FIELDKIND"))).ToArray()
             Assert.AreEqual({2, 1, 3, 4, 2}, aKinds)

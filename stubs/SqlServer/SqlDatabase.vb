@@ -1,7 +1,9 @@
 ' Stand-in for Microsoft SQL Server: one database (the file NAME.db in the data folder) run by
 ' SQLite through Microsoft.Data.Sqlite. All client connections to a database share one SQLite
 ' connection and its statements run one at a time, so a transaction on one connection and a
-' write on another both go through (SQLite alone would let the second writer wait).
+' write on another both go through (SQLite alone would let the second writer wait). A
+' SELECT ... FROM TABLE WITH (UPDLOCK) waits while another connection's transaction holds TABLE
+' that way, and inside a transaction holds it until that transaction ends.
 
 ''' <summary>What one statement of a batch gave back: rows with their columns, a count, an error.</summary>
 Public Class StatementResult
@@ -52,6 +54,7 @@ Public Class SqlDatabase
     Private ReadOnly cn As SqliteConnection
     Private iTxCount As Integer
     Private iTxGeneration As Integer
+    Private ReadOnly oUpdLocks As New Dictionary(Of String, SessionState)(StringComparer.OrdinalIgnoreCase)
 
     Private Sub New(ByVal sName As String, ByVal sFile As String, ByVal bCreate As Boolean)
         Name = sName
@@ -127,6 +130,10 @@ Public Class SqlDatabase
                                " TRANSACTION request has no corresponding BEGIN TRANSACTION.")
         End If
         s.InTx = False
+        For Each sTable As String In New List(Of String)(oUpdLocks.Keys)
+            If oUpdLocks(sTable) Is s Then oUpdLocks.Remove(sTable)
+        Next
+        Monitor.PulseAll(Me)
         ' A rollback on another connection has already ended the shared SQLite transaction.
         If s.TxGeneration <> iTxGeneration Then Return s.TxId
         If bCommit Then
@@ -170,6 +177,7 @@ Public Class SqlDatabase
     Private Shared ReadOnly reBegin As New Regex("^BEGIN\s+TRAN(SACTION)?(\s+\w+)?$", RegexOptions.IgnoreCase)
     Private Shared ReadOnly reEnd As New Regex("^(COMMIT|ROLLBACK)(\s+(TRAN|TRANSACTION|WORK))?(\s+\w+)?$", RegexOptions.IgnoreCase)
     Private Shared ReadOnly reNoCount As New Regex("^SET\s+NOCOUNT\s+(ON|OFF)$", RegexOptions.IgnoreCase)
+    Private Shared ReadOnly reUpdLock As New Regex("(""[^""]+""|\w+)\s+(WITH\s*\(\s*UPDLOCK\s*\))", RegexOptions.IgnoreCase)
 
     ''' <summary>Runs a batch statement by statement; stops at the first error.</summary>
     Public Function Execute(ByVal s As SessionState, ByVal sSql As String, ByVal params As Dictionary(Of String, Object)) As List(Of StatementResult)
@@ -206,6 +214,16 @@ Public Class SqlDatabase
 
     Private Sub RunStatement(ByVal s As SessionState, ByVal sStatement As String, ByVal sUpper As String,
                              ByVal params As Dictionary(Of String, Object), ByVal r As StatementResult)
+        Dim mLock As Match = reUpdLock.Match(sStatement)
+        If mLock.Success Then
+            Dim sTable As String = mLock.Groups(1).Value.Trim(""""c)
+            Dim oOwner As SessionState = Nothing
+            While oUpdLocks.TryGetValue(sTable, oOwner) AndAlso oOwner IsNot s
+                Monitor.Wait(Me)
+            End While
+            If s.InTx Then oUpdLocks(sTable) = s
+            sStatement = sStatement.Remove(mLock.Groups(2).Index, mLock.Groups(2).Length)
+        End If
         If sUpper.StartsWith("SELECT") Then
             r.CurCmd = &HC1
         ElseIf sUpper.StartsWith("INSERT") Then
