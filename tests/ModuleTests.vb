@@ -19,11 +19,12 @@ Public Class ModuleTests
     <Test>
     Public Sub GetIdFromCounterNeverHandsOneIdToTwoClients()
         Dim lIds As New Concurrent.ConcurrentBag(Of Integer)
-        Dim aClients() As Threading.Thread = Enumerable.Range(0, 2).Select(Function(t) New Threading.Thread(Sub()
-                                                                                                                 For i As Integer = 1 To 25
-                                                                                                                     lIds.Add(GetIdFromCounter("CNS_REPORT"))
-                                                                                                                 Next
-                                                                                                             End Sub)).ToArray()
+        Dim aTakeIds As Threading.ThreadStart = Sub()
+                                                    For i As Integer = 1 To 25
+                                                        lIds.Add(GetIdFromCounter("CNS_REPORT"))
+                                                    Next
+                                                End Sub
+        Dim aClients() As Threading.Thread = {New Threading.Thread(aTakeIds), New Threading.Thread(aTakeIds)}
         Array.ForEach(aClients, Sub(t) t.Start())
         Array.ForEach(aClients, Sub(t) t.Join())
         Assert.AreEqual(50, lIds.Distinct().Count())
