@@ -169,16 +169,16 @@ Partial Public Class frmMain
         End Try
     End Function
     Private Function GetFieldCurrentArea(ByVal sField As String) As Int32
-        ' Maps the grid's area enum value to this form's own area number: 1 gives 4, 3 gives 1, 2
-        ' gives 2, 0 gives 3. Any other value falls through and returns 0, the Int32 default.
-        Select Case CInt(pgcReport.Fields(sField).Area)
-            Case 1
+        ' Maps the grid's area to this form's own area number: Column gives 4, Data gives 1,
+        ' Filter gives 2, Row gives 3. Any other value falls through and returns 0, the Int32 default.
+        Select Case pgcReport.Fields(sField).Area
+            Case PivotArea.ColumnArea
                 Return 4
-            Case 3
+            Case PivotArea.DataArea
                 Return 1
-            Case 2
+            Case PivotArea.FilterArea
                 Return 2
-            Case 0
+            Case PivotArea.RowArea
                 Return 3
         End Select
     End Function

@@ -92,9 +92,9 @@ Module mdlTORROVELAnalysis
                     Do While dTbl.Read
                         If sPassword <> dTbl.GetValue(2) Then
                             MessageBox.Show(sUser & " password does not matching.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            CheckUserLogin = -1
+                            CheckUserLogin = UserLoginStatus.WrongPassword
                         Else
-                            CheckUserLogin = 1
+                            CheckUserLogin = UserLoginStatus.NoError
                             iCurrentUser = dTbl.GetValue(0)
                             sCurrentUser = dTbl.GetValue(1)
                             iCurrentUserGroup = dTbl.GetValue(3)
@@ -105,13 +105,13 @@ Module mdlTORROVELAnalysis
                     Loop
                 Else
                     MessageBox.Show(sUser & " is not supported username.", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    CheckUserLogin = 0
+                    CheckUserLogin = UserLoginStatus.InvalidUserName
                 End If
                 dTbl.Close()
 
                 If dOnline Then
                     MessageBox.Show(sUser & " is currently seems online or didn't shutdown safely. ", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                ElseIf CheckUserLogin = 1 Then
+                ElseIf CheckUserLogin = UserLoginStatus.NoError Then
                     dCmd.CommandText = "UPDATE CNS_USER SET IS_ONLINE = 1 WHERE STR_USER = @User"
                     dCmd.ExecuteNonQuery()
                 End If
