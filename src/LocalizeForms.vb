@@ -13,14 +13,14 @@ Module LocalizeForms
     ''' </summary>
     Public Culture = CultureInfo.CurrentCulture
 
-    Public Sub SetCulture(ByVal cInfo As String)
+    Public Sub SetCulture(ByVal sLanguage As String)
         ' Any failure here is swallowed and execution continues with the next statement. A missing
         ' control or resource therefore skips only that one caption, and the caller is never told.
         On Error Resume Next
 
         ' The comparison is exact. Any code other than "EN", "TR" or "RU" leaves Culture as it
         ' was, and the captions are reloaded in that culture.
-        Select Case cInfo
+        Select Case sLanguage
             Case "EN"
                 ' A neutral name like "en" yields a specific culture.
                 Culture = CultureInfo.CreateSpecificCulture("en")

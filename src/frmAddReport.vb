@@ -29,12 +29,12 @@ Public Class frmAddReport
 
     End Sub
 
-    Private Sub SetCultureUI(ByVal cInfo As String)
+    Private Sub SetCultureUI(ByVal sLanguage As String)
         ' Any failing line is skipped so one bad resource does not stop the remaining captions.
         ' The keys are the same names the designer uses with ApplyResources.
         On Error Resume Next
 
-        Thread.CurrentThread.CurrentUICulture = New CultureInfo(cInfo)
+        Thread.CurrentThread.CurrentUICulture = New CultureInfo(sLanguage)
 
         Me.colALIAS.Caption = Rmngr.GetString("colALIAS.Caption")
         Me.colFIELDKIND.Caption = Rmngr.GetString("colFIELDKIND.Caption")
@@ -84,8 +84,7 @@ Public Class frmAddReport
 
                 cbeSQLServerName.Properties.Items.Clear()
 
-                Dim instance As System.Data.Sql.SqlDataSourceEnumerator = System.Data.Sql.SqlDataSourceEnumerator.Instance
-                Dim table As DataTable = instance.GetDataSources()
+                Dim table As DataTable = System.Data.Sql.SqlDataSourceEnumerator.Instance.GetDataSources()
 
                 For Each row As DataRow In table.Rows
                     ' Column 1 holds the instance name. It is DBNull for a default instance, which
@@ -146,21 +145,19 @@ Public Class frmAddReport
     Private Sub cbeSQLServerName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbeSQLServerName.SelectedIndexChanged
         cbeDBName.Properties.Items.Clear()
         Dim smoServer As Server
-        Dim sServerName As String
         Dim d As Database
         Dim ex As Exception
-        Dim databaseNames As String
+        Dim sErrorMessage As String
 
         If Not cbeSQLServerName.SelectedIndex = -1 Then
-            sServerName = cbeSQLServerName.Text
-            smoServer = New Server(sServerName)
+            smoServer = New Server(cbeSQLServerName.Text)
             Try
                 For Each d In smoServer.Databases
 
                     cbeDBName.Properties.Items.Add(d.Name)
                 Next
             Catch ex
-                databaseNames = ex.Message
+                sErrorMessage = ex.Message
             End Try
         End If
 
@@ -233,15 +230,15 @@ Public Class frmAddReport
             gvFields.DeleteSelectedRows()
             Me.TMP_FIELDTableAdapter.Update(TORROVELAnalysisDataSet)
 
-            For q As Integer = 0 To readerTable.FieldCount - 1 Step 1
+            For iField As Integer = 0 To readerTable.FieldCount - 1 Step 1
                 gvFields.AddNewRow()
                 gvFields.SetRowCellValue(DevExpress.XtraGrid.GridControl.NewItemRowHandle, "SELECTED", True)
-                gvFields.SetRowCellValue(DevExpress.XtraGrid.GridControl.NewItemRowHandle, "FIELDNAME", readerTable.GetName(q))
-                gvFields.SetRowCellValue(DevExpress.XtraGrid.GridControl.NewItemRowHandle, "ALIAS", readerTable.GetName(q))
+                gvFields.SetRowCellValue(DevExpress.XtraGrid.GridControl.NewItemRowHandle, "FIELDNAME", readerTable.GetName(iField))
+                gvFields.SetRowCellValue(DevExpress.XtraGrid.GridControl.NewItemRowHandle, "ALIAS", readerTable.GetName(iField))
                 ' These numbers are ID_FIELD_KIND values shown through replueFieldType, so each
                 ' must exist in CNS_FIELD_KIND. Types not listed here fall back to 2, the same as
                 ' int.
-                Select Case readerTable.GetDataTypeName(q)
+                Select Case readerTable.GetDataTypeName(iField)
                     Case "int"
                         gvFields.SetRowCellValue(DevExpress.XtraGrid.GridControl.NewItemRowHandle, "FIELDKIND", 2)
                     Case "float"
@@ -270,7 +267,7 @@ Public Class frmAddReport
     Private Sub wp4Fields_PageValidating(ByVal sender As Object, ByVal e As DevExpress.XtraWizard.WizardPageValidatingEventArgs) Handles wp4Fields.PageValidating
         If bConnected = True Then Me.TMP_FIELDTableAdapter.Update(TORROVELAnalysisDataSet)
 
-        Dim xyz As String = CreateSelectString()
+        Dim sSelectString As String = CreateSelectString()
     End Sub
     ''' <summary>
     ''' Builds a SELECT from the selected grid rows in grid order. The first field gets no leading
@@ -281,13 +278,13 @@ Public Class frmAddReport
         Dim sReportString As String = "SELECT "
         Dim iFirstFieldSelectedCount As Integer
         Try
-            For q As Integer = 0 To gvFields.RowCount - 1
+            For iRow As Integer = 0 To gvFields.RowCount - 1
 
-                If gvFields.GetRowCellValue(q, "SELECTED") = True Then
+                If gvFields.GetRowCellValue(iRow, "SELECTED") = True Then
                     If iFirstFieldSelectedCount = 0 Then
-                        sReportString &= gvFields.GetRowCellValue(q, "FIELDNAME") & " AS [" & gvFields.GetRowCellValue(q, "ALIAS") & "]"
+                        sReportString &= gvFields.GetRowCellValue(iRow, "FIELDNAME") & " AS [" & gvFields.GetRowCellValue(iRow, "ALIAS") & "]"
                     Else
-                        sReportString &= ", " & gvFields.GetRowCellValue(q, "FIELDNAME") & " AS [" & gvFields.GetRowCellValue(q, "ALIAS") & "]"
+                        sReportString &= ", " & gvFields.GetRowCellValue(iRow, "FIELDNAME") & " AS [" & gvFields.GetRowCellValue(iRow, "ALIAS") & "]"
                     End If
                     iFirstFieldSelectedCount += 1
                 End If

@@ -68,11 +68,11 @@ Public Class frmRegister
         End If
     End Sub
 
-    Private Sub SetCultureUI(ByVal cInfo As String)
+    Private Sub SetCultureUI(ByVal sLanguage As String)
         ' A failing step is skipped and the remaining labels are still set.
         On Error Resume Next
         ' GetString reads CurrentUICulture, so the culture must be set before the lookups below.
-        Thread.CurrentThread.CurrentUICulture = New CultureInfo(cInfo)
+        Thread.CurrentThread.CurrentUICulture = New CultureInfo(sLanguage)
 
         Me.Text = Rmngr.GetString("$this.Text")
         Me.gcComplete.Text = Rmngr.GetString("gcComplete.Text")
