@@ -1,4 +1,4 @@
-''' <summary>Job 3: logging in through frmLogin and CheckUserLogin's branches.</summary>
+''' <summary>Logging in through frmLogin and CheckUserLogin's branches.</summary>
 <TestFixture>
 Public Class LoginTests
 
