@@ -147,7 +147,6 @@ Public Class frmAddReport
         Dim smoServer As Server
         Dim d As Database
         Dim ex As Exception
-        Dim sErrorMessage As String
 
         If Not cbeSQLServerName.SelectedIndex = -1 Then
             smoServer = New Server(cbeSQLServerName.Text)
@@ -157,7 +156,6 @@ Public Class frmAddReport
                     cbeDBName.Properties.Items.Add(d.Name)
                 Next
             Catch ex
-                sErrorMessage = ex.Message
             End Try
         End If
 
@@ -267,7 +265,7 @@ Public Class frmAddReport
     Private Sub wp4Fields_PageValidating(ByVal sender As Object, ByVal e As DevExpress.XtraWizard.WizardPageValidatingEventArgs) Handles wp4Fields.PageValidating
         If bConnected = True Then Me.TMP_FIELDTableAdapter.Update(TORROVELAnalysisDataSet)
 
-        Dim sSelectString As String = CreateSelectString()
+        CreateSelectString()
     End Sub
     ''' <summary>
     ''' Builds a SELECT from the selected grid rows in grid order. The first field gets no leading
